@@ -1,0 +1,4 @@
+Partial Class MenuEditorForm
+    Inherits System.Windows.Forms.Form
+
+End Class
