@@ -1,0 +1,89 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Helpers for the tests: a menu file written to a new folder, and the main form opened on it
+''' the way the program opens one (LoadMenu1, as MenuEditorForm_Load and Open do).
+''' </summary>
+Public Module TestMenu
+
+    Public Const SampleMenu As String =
+        "<mml><menu id=""MainMenu"" layout=""DesktopMedium"">" &
+        "<element id=""El_A""><label type=""name"" textid=""TXT_A"" />" &
+        "<icon pos=""selected"" source=""internal"">IC_A_SEL</icon>" &
+        "<icon pos=""unselected"" source=""internal"">IC_A_UNSEL</icon><link type=""internal"">LNK_A</link></element>" &
+        "<element id=""El_B""><label type=""name""><text>Bee</text></label>" &
+        "<menu id=""SubB"" layout=""TabMenu"">" &
+        "<element id=""El_B1""><label type=""name"" textid=""TXT_B1"" /></element>" &
+        "<element id=""El_B2""><label type=""name"" textid=""TXT_B2"" /></element></menu></element>" &
+        "<element id=""El_C""><label type=""name"" textid=""TXT_C"" />" &
+        "<icon pos=""selected"" source=""internal"">IC_C_SEL</icon></element>" &
+        "</menu></mml>"
+
+    Public Function WriteMenu(Optional ByVal xml As String = SampleMenu) As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "menutest_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Dim file As String = Path.Combine(dir, "menu.ml")
+        System.IO.File.WriteAllText(file, xml)
+        Return file
+    End Function
+
+    ''' <summary>Captions of the message boxes that the closer below has closed.</summary>
+    Public Messages As New List(Of String)
+    Private WithEvents closer As Timer
+
+    ''' <summary>Set by a test to answer its next dialog itself instead of closing it.</summary>
+    Public Answer As Action(Of Form)
+
+    ''' <summary>
+    ''' Message boxes and dialogs are modal: this timer ticks inside their loop, records each
+    ''' one's caption and closes it, or hands a dialog to Answer.
+    ''' </summary>
+    Private Sub closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles closer.Tick
+        For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If open.Modal Then
+                Messages.Add(open.Text)
+                If Answer IsNot Nothing AndAlso open.GetType().Name <> "MessageBoxForm" Then
+                    Dim a As Action(Of Form) = Answer
+                    Answer = Nothing
+                    a(open)
+                Else
+                    open.Close()
+                End If
+            End If
+        Next
+    End Sub
+
+    Public Function OpenForm(ByVal file As String) As MenuEditorForm
+        If closer IsNot Nothing Then closer.Dispose()
+        closer = New Timer With {.Interval = 50, .Enabled = True}
+        Messages.Clear()
+        Dim f As New MenuEditorForm
+        f.Show()
+        CallPrivate(f, "LoadMenu1", file)
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Public Function CallPrivate(ByVal o As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return o.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(o, args)
+    End Function
+
+    Public Function FindNode(ByVal nodes As TreeNodeCollection, ByVal text As String) As TreeNode
+        For Each n As TreeNode In nodes
+            If n.Text = text Then Return n
+            Dim c As TreeNode = FindNode(n.Nodes, text)
+            If c IsNot Nothing Then Return c
+        Next
+        Return Nothing
+    End Function
+
+    Public Function Saved(ByVal f As MenuEditorForm) As XmlDocument
+        f.xmld.Save(f.tbFilePath.Text)
+        Dim d As New XmlDocument
+        d.Load(f.tbFilePath.Text)
+        Return d
+    End Function
+
+End Module
