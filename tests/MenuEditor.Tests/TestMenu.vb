@@ -59,11 +59,25 @@ Public Module TestMenu
         If closer IsNot Nothing Then closer.Dispose()
         closer = New Timer With {.Interval = 50, .Enabled = True}
         Messages.Clear()
+        Answer = Nothing
         Dim f As New MenuEditorForm
         f.Show()
         CallPrivate(f, "LoadMenu1", file)
         Application.DoEvents()
         Return f
+    End Function
+
+    ''' <summary>Answers a save dialog with the given file name.</summary>
+    Public Function SaveAs(ByVal file As String) As Action(Of Form)
+        Return Sub(dlg As Form)
+                   Dim box As Control = AllControls(dlg).First(Function(c) TypeOf c Is ComboBox AndAlso c.Text = "menu.ml")
+                   box.Text = file
+                   CType(dlg.AcceptButton, Button).PerformClick()
+               End Sub
+    End Function
+
+    Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function
 
     Public Function CallPrivate(ByVal o As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
