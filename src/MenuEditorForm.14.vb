@@ -413,7 +413,7 @@ Partial Public Class MenuEditorForm
                 Else
                     ' Unchecked switches back to literal text. The textid attribute goes, and an
                     ' empty text element is appended at the end of the label node.
-                    nnode.Attributes.Remove(nnode.Attributes.Item("textid"))
+                    nnode.Attributes.Remove(nnode.Attributes("textid"))
                     'Add new node 
                     nnode.AppendChild(xmld.CreateElement("text"))
                     ncmbBox.Enabled = False
@@ -467,7 +467,7 @@ Partial Public Class MenuEditorForm
             Dim ncmbTextId As ComboBox = CType(cmbTextId, ComboBox)
             If Not IsNothing(ncmbTextId.Tag) Then
                 Dim nLabelNode As XmlNode = CType(ncmbTextId.Tag, XmlNode)
-                Dim nLabelAttr As XmlAttribute = nLabelNode.Attributes.Item("textid")
+                Dim nLabelAttr As XmlAttribute = nLabelNode.Attributes("textid")
                 If Not IsNothing(nLabelAttr) Then
                     ' The value is written only when the label already has a textid attribute, so
                     ' a label using a text element is left alone. Comparing first avoids reloading

@@ -164,7 +164,7 @@ Partial Public Class MenuEditorForm
 
                         ' The new node must carry an "id" attribute, because Value is read without
                         ' a check.
-                        Dim tvn_ As New TreeNode(xmlnTab.Attributes.Item("id").Value)
+                        Dim tvn_ As New TreeNode(xmlnTab.Attributes("id").Value)
                         tvn_.Tag = xmlnTab
                         tvn_.ImageIndex = 4
                         tvn_.SelectedImageIndex = 4
@@ -590,7 +590,7 @@ Partial Public Class MenuEditorForm
             ' example, 3 tabs gives index 3, the new fourth tab.
             FillMenuTabData(tvMenu.SelectedNode, tcMenu.TabCount)
 
-            Dim tvn_ As TreeNode = New TreeNode(xml_.Attributes.Item("id").Value)
+            Dim tvn_ As TreeNode = New TreeNode(xml_.Attributes("id").Value)
             tvn_.Tag = xml_
             tvn_.ImageIndex = 4
             tvn_.SelectedImageIndex = 4
@@ -670,7 +670,7 @@ Partial Public Class MenuEditorForm
                     xmln = CType(tn_.Tag, XmlNode)
                     If Not IsNothing(xmln) AndAlso xmln Is xmlx Then
 
-                        Dim tvn_ As New TreeNode(xmlnLnk.Attributes.Item("id").Value)
+                        Dim tvn_ As New TreeNode(xmlnLnk.Attributes("id").Value)
                         tvn_.Tag = xmlnLnk
                         tvn_.ImageIndex = 4
                         tvn_.SelectedImageIndex = 4

@@ -6,7 +6,7 @@ Public Class StartTests
         Try
             Dim root As TreeNode = f.tvMenu.Nodes(0)
             Assert.Equal("MainMenu", root.Text)
-            Assert.Equal({"El_A", "El_B", "El_C"}, (From n As TreeNode In root.Nodes Select n.Text).ToArray())
+            Assert.Equal({"El_A", "El_B", "El_C", "El_D"}, (From n As TreeNode In root.Nodes Select n.Text).ToArray())
             Assert.Equal("SubB", root.Nodes(1).Nodes(0).Text)
             Assert.Equal(2, root.Nodes(1).Nodes(0).Nodes.Count)
             Assert.Contains("Load File:", f.rtbXMLLoaderLog.Text)

@@ -19,6 +19,10 @@ Public Module TestMenu
         "<element id=""El_B2""><label type=""name"" textid=""TXT_B2"" /></element></menu></element>" &
         "<element id=""El_C""><label type=""name"" textid=""TXT_C"" />" &
         "<icon pos=""selected"" source=""internal"">IC_C_SEL</icon></element>" &
+        "<element id=""El_D""><label type=""name"" textid=""TXT_D"" />" &
+        "<menu id=""SubD"" layout=""SingleRow"">" &
+        "<element id=""El_D1""><label type=""name"" textid=""TXT_D1"" /><icon pos=""left"" source=""internal"">IC_D1</icon></element>" &
+        "<element id=""El_D2""><label type=""name"" textid=""TXT_D2"" /></element></menu></element>" &
         "</menu></mml>"
 
     Public Function WriteMenu(Optional ByVal xml As String = SampleMenu) As String
@@ -91,6 +95,13 @@ Public Module TestMenu
             If c IsNot Nothing Then Return c
         Next
         Return Nothing
+    End Function
+
+    ''' <summary>Selects the tree node with this text, as a click on it does.</summary>
+    Public Function SelectNode(ByVal f As MenuEditorForm, ByVal text As String) As TreeNode
+        f.tvMenu.SelectedNode = FindNode(f.tvMenu.Nodes, text)
+        Application.DoEvents()
+        Return f.tvMenu.SelectedNode
     End Function
 
     Public Function Saved(ByVal f As MenuEditorForm) As XmlDocument

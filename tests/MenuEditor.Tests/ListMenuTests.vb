@@ -1,0 +1,20 @@
+Public Class ListMenuTests
+
+    <Fact>
+    Public Sub InsertPutsANewRowBeforeTheSelectedOne()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            Dim subMenu As TreeNode = SelectNode(f, "SubD")
+            Assert.Equal(3, f.tabViever.SelectedIndex)
+            f.lvItems.Items(1).Selected = True
+            f.btnM3_Insert.PerformClick()
+            Dim ids As String() = (From n As XmlNode In Saved(f).SelectNodes("//menu[@id='SubD']/element") Select n.Attributes("id").Value).ToArray()
+            Assert.Equal({"El_D1", "ItemID_1", "El_D2"}, ids)
+            Assert.Equal(ids, (From n As TreeNode In subMenu.Nodes Select n.Text).ToArray())
+            Assert.Equal(3, f.lvItems.Items.Count)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,20 @@
+Public Class TabMenuTests
+
+    <Fact>
+    Public Sub InsertAndAddPutNewElementsInTheXmlTheTreeAndTheTabs()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            Dim subMenu As TreeNode = SelectNode(f, "SubB")
+            Assert.Equal(2, f.tabViever.SelectedIndex)
+            f.btnM2_Insert.PerformClick()
+            f.btnM2_Add.PerformClick()
+            Dim ids As String() = (From n As XmlNode In Saved(f).SelectNodes("//menu[@id='SubB']/element") Select n.Attributes("id").Value).ToArray()
+            Assert.Equal({"TabID_1", "El_B1", "El_B2", "TabID_2"}, ids)
+            Assert.Equal(ids, (From n As TreeNode In subMenu.Nodes Select n.Text).ToArray())
+            Assert.Equal(4, f.tcMenu.TabCount)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+End Class
