@@ -10,6 +10,10 @@ Partial Public Class MenuEditorForm
 	''' so the add and delete buttons always match the XML.
 	''' </summary>
 	Private Sub FillElementData(ByVal Node As TreeNode)
+		' Filling sets the Internal check boxes, whose handlers write to the XML while
+		' m_bFillManual is True, so it is cleared here and restored at the end.
+		Dim m_bfill As Boolean = m_bFillManual
+		m_bFillManual = False
 		Dim _node As XmlNode = Node.Tag
 		tabViever.TabPages.Item(0).Tag = _node
 		'0
@@ -489,6 +493,7 @@ Partial Public Class MenuEditorForm
 				End If
 			End If
 		End If
+		m_bFillManual = m_bfill
 	End Sub
 #End Region
 

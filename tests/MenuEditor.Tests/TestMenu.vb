@@ -19,7 +19,7 @@ Public Module TestMenu
         "<element id=""El_B2""><label type=""name"" textid=""TXT_B2"" /></element></menu></element>" &
         "<element id=""El_C""><label type=""name"" textid=""TXT_C"" />" &
         "<icon pos=""selected"" source=""internal"">IC_C_SEL</icon></element>" &
-        "<element id=""El_D""><label type=""name"" textid=""TXT_D"" />" &
+        "<element id=""El_D""><label type=""name"" textid=""TXT_D"" /><icon pos=""selected"" source=""internal"">IC_D_SEL</icon>" &
         "<menu id=""SubD"" layout=""SingleRow"">" &
         "<element id=""El_D1""><label type=""name"" textid=""TXT_D1"" /><icon pos=""left"" source=""internal"">IC_D1</icon></element>" &
         "<element id=""El_D2""><label type=""name"" textid=""TXT_D2"" /></element></menu></element>" &
@@ -42,7 +42,7 @@ Public Module TestMenu
 
     ''' <summary>
     ''' Message boxes and dialogs are modal: this timer ticks inside their loop, records each
-    ''' one's caption and closes it, or hands a dialog to Answer.
+    ''' one's caption and answers it Yes or closes it, or hands a dialog to Answer.
     ''' </summary>
     Private Sub closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles closer.Tick
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray()
@@ -53,7 +53,9 @@ Public Module TestMenu
                     Answer = Nothing
                     a(open)
                 Else
-                    open.Close()
+                    ' a question is answered Yes, anything else is closed
+                    Dim yes As Button = AllControls(open).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                    If yes IsNot Nothing Then yes.PerformClick() Else open.Close()
                 End If
             End If
         Next
