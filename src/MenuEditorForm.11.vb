@@ -93,6 +93,10 @@ Partial Public Class MenuEditorForm
         ' first delete old values
         pbMenu1_FS.Image = Nothing
         pbMenu1_FUS.Image = Nothing
+        pbMenu1_Shortcut.Image = Nothing
+        pbMenu1_FS.BackColor = lb_Color
+        pbMenu1_FUS.BackColor = lb_Color
+        pbMenu1_Shortcut.BackColor = lb_Color
 
         tbMenu1_ElementId.Tag = Nothing
         tbMenu1_ElementId.Text = Nothing
@@ -429,6 +433,11 @@ Partial Public Class MenuEditorForm
                                 tbMN1_IcShortcut_File.Text = lb_MenuEle.InnerXml
                                 Dim lb_path As String
                                 lb_path = dirPath_ + "\" + tbMN1_IcShortcut_File.Text.Replace("/", "\")
+                                Try
+                                    pbMenu1_Shortcut.Image = System.Drawing.Image.FromFile(lb_path)
+                                Catch ex As Exception
+                                    pbMenu1_Shortcut.BackColor = Color.Red
+                                End Try
                             End If
                         Catch ex As Exception
                             cbMN1_IcShortcut_Internal.Checked = False

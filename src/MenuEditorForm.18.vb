@@ -660,7 +660,7 @@ Partial Public Class MenuEditorForm
 
                 ' The new item is inserted before the XML node of the first selected list item,
                 ' and the list is refilled at that item's index.
-                Dim xmlnLnk As XmlNode = CreateElement(xmlp, "ItemID_", False, False, False)
+                Dim xmlnLnk As XmlNode = CreateElement(xmlp, "ItemID_", True, False, False)
                 xmlp.InsertBefore(xmlnLnk, xmlx)
 
                 Dim ItmIndex As Integer = lvItems.SelectedIndices(0)

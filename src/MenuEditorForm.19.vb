@@ -318,7 +318,7 @@ Partial Public Class MenuEditorForm
         'This method add item
         If Not IsNothing(tabViever.SelectedTab.Tag) Then
             Dim xmlItem As XmlNode = tabViever.SelectedTab.Tag
-            Dim xmlNewChild As XmlNode = CreateElement(xmlItem, "ItemID_", False, False, False)
+            Dim xmlNewChild As XmlNode = CreateElement(xmlItem, "ItemID_", True, False, False)
             xmlItem.AppendChild(xmlNewChild)
             ' The count taken before the refill is the index the appended item takes, as long as
             ' every element child shows up in the list.

@@ -103,8 +103,7 @@ Partial Public Class MenuEditorForm
                 tvnel.ImageIndex = 4
                 tvnel.SelectedImageIndex = 4
                 AddChildNodes(tvnel)
-            End If
-            If nType.Equals(STR_MENU) Then
+            ElseIf nType.Equals(STR_MENU) Then
                 nType = node.Attributes("id").Value
                 Dim tvnm As TreeNode = tvMenu.Nodes.Add(nType)
                 tvnm.Tag = node
@@ -153,8 +152,7 @@ Partial Public Class MenuEditorForm
                 End If
 
                 AddChildNodes(tvnel)
-            End If
-            If nType.Equals(STR_MENU) Then
+            ElseIf nType.Equals(STR_MENU) Then
                 nType = node.Attributes("id").Value
                 Dim le As String
                 Try

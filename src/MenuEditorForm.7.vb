@@ -103,7 +103,7 @@ Partial Public Class MenuEditorForm
         tbMN3_IcShortcut_File.Text = Nothing
         ' The shortcut Browse button's Tag is reset here, and the shortcut branch of the fill
         ' below sets it again when a shortcut icon exists.
-        btnMN3_Shortcut_Browse.Tag = tbMN3_IcRight_File
+        btnMN3_Shortcut_Browse.Tag = tbMN3_IcShortcut_File
         btnMN3_Shortcut_Browse.Enabled = False
 
         cbMN3_LinkType.Tag = Nothing

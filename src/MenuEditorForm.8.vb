@@ -186,7 +186,7 @@ Partial Public Class MenuEditorForm
 
 		tbMN2_LbName_Text.Tag = Nothing
 		tbMN2_LbName_Text.Enabled = False
-		tbMN2_LbName_Text.Enabled = False
+		tbMN2_LbName_Text.Text = Nothing
 		'Sel
 		cbMN2_IcSelected_Internal.Tag = Nothing
 		cbMN2_IcSelected_Internal.Checked = False
@@ -496,7 +496,7 @@ Partial Public Class MenuEditorForm
 									cmbMN2_IcUnSel_SourceId.Text = Nothing
 									tbMN2_IcUnSel_File.Enabled = False
 									tbMN2_IcUnSel_File.Text = Nothing
-									btnMN2_UnSel_Browse.Enabled = True
+									btnMN2_UnSel_Browse.Enabled = False
 								End Try
 							End If
 

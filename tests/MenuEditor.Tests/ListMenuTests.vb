@@ -17,4 +17,17 @@ Public Class ListMenuTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AddGivesTheNewRowALeftIcon()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            SelectNode(f, "SubD")
+            f.btnM3_Add.PerformClick()
+            Dim added As XmlNode = Saved(f).SelectSingleNode("//menu[@id='SubD']/element[@id='ItemID_1']")
+            Assert.Equal({"left"}, (From i As XmlNode In added.SelectNodes("icon") Select i.Attributes("pos").Value).ToArray())
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
 End Class

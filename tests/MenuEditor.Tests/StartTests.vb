@@ -26,4 +26,14 @@ Public Class StartTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ElementWithIdMenuIsShownOnce()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu("<mml><menu id=""M""><element id=""E""><menu id=""S"" layout=""SingleRow""><element id=""menu"" /></menu></element></menu></mml>"))
+        Try
+            Assert.Equal(1, FindNode(f.tvMenu.Nodes, "S").Nodes.Count)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
 End Class

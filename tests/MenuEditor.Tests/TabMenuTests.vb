@@ -17,4 +17,30 @@ Public Class TabMenuTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TabWithoutNameLabelShowsNoName()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            SelectNode(f, "SubB")
+            Assert.Equal("One", f.tbMN2_LbName_Text.Text)
+            f.tcMenu.SelectedIndex = 1
+            Assert.Equal("", f.tbMN2_LbName_Text.Text)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnselectedIconWithoutSourceDisablesItsBrowse()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            SelectNode(f, "SubB")
+            f.tcMenu.SelectedIndex = 1
+            Assert.False(f.tbMN2_IcUnSel_File.Enabled)
+            Assert.False(f.btnMN2_UnSel_Browse.Enabled)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
 End Class

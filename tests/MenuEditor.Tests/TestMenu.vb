@@ -15,8 +15,8 @@ Public Module TestMenu
         "<icon pos=""unselected"" source=""internal"">IC_A_UNSEL</icon><link type=""internal"">LNK_A</link></element>" &
         "<element id=""El_B""><label type=""name""><text>Bee</text></label>" &
         "<menu id=""SubB"" layout=""TabMenu"">" &
-        "<element id=""El_B1""><label type=""name"" textid=""TXT_B1"" /></element>" &
-        "<element id=""El_B2""><label type=""name"" textid=""TXT_B2"" /></element></menu></element>" &
+        "<element id=""El_B1""><label type=""name""><text>One</text></label></element>" &
+        "<element id=""El_B2""><icon pos=""unselected"">IC_B2</icon></element></menu></element>" &
         "<element id=""El_C""><label type=""name"" textid=""TXT_C"" />" &
         "<icon pos=""selected"" source=""internal"">IC_C_SEL</icon></element>" &
         "<element id=""El_D""><label type=""name"" textid=""TXT_D"" /><icon pos=""selected"" source=""internal"">IC_D_SEL</icon>" &
