@@ -195,7 +195,7 @@ Partial Public Class MenuEditorForm
 							tbEL_IcSel_File.Text = obj.InnerXml
 							' The content is taken relative to dirPath_, with "/" turned into "\".
 							' For example, dirPath_ "C:\m" and "ic/a.png" give "C:\m\ic\a.png".
-							Dim _file As String = dirPath_ + "\" + tbEL_IcSel_File.Text.Replace("/", "\")
+							Dim _file As String = dirPath_ + IO.Path.DirectorySeparatorChar + tbEL_IcSel_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 							Try
 								' The colour is reset before loading so that red only marks a file
 								' that failed to load for this element.
@@ -242,7 +242,7 @@ Partial Public Class MenuEditorForm
 							cmbEL_IcUnSel_SourceId.Text = Nothing
 							tbEL_IcUnSel_File.Enabled = True
 							tbEL_IcUnSel_File.Text = obj.InnerXml
-							Dim _file As String = dirPath_ + "\" + tbEL_IcUnSel_File.Text.Replace("/", "\")
+							Dim _file As String = dirPath_ + IO.Path.DirectorySeparatorChar + tbEL_IcUnSel_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 							btnEL_UnSel_Browse.Enabled = True
 							Try
 								pbUnSelected.BackColor = Nothing
@@ -287,7 +287,7 @@ Partial Public Class MenuEditorForm
 							cmbEL_IcShortcut_SourceId.Text = Nothing
 							tbEL_IcShortcut_File.Enabled = True
 							tbEL_IcShortcut_File.Text = obj.InnerXml
-							Dim _file As String = dirPath_ + "\" + tbEL_IcShortcut_File.Text.Replace("/", "\")
+							Dim _file As String = dirPath_ + IO.Path.DirectorySeparatorChar + tbEL_IcShortcut_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 							Try
 								pbShortcut.BackColor = Nothing
 								pbShortcut.Image = Image.FromFile(_file)
@@ -331,7 +331,7 @@ Partial Public Class MenuEditorForm
 							cmbEL_IcLeft_SourceId.Text = Nothing
 							tbEL_IcLeft_File.Enabled = True
 							tbEL_IcLeft_File.Text = obj.InnerXml
-							Dim _file As String = dirPath_ + "\" + tbEL_IcLeft_File.Text.Replace("/", "\")
+							Dim _file As String = dirPath_ + IO.Path.DirectorySeparatorChar + tbEL_IcLeft_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 							Try
 								pbLeft.BackColor = Nothing
 								pbLeft.Image = Image.FromFile(_file)
@@ -375,7 +375,7 @@ Partial Public Class MenuEditorForm
 							cmbEL_IcRight_SourceId.Text = Nothing
 							tbEL_IcRight_File.Enabled = True
 							tbEL_IcRight_File.Text = obj.InnerXml
-							Dim _file As String = dirPath_ + "\" + tbEL_IcRight_File.Text.Replace("/", "\")
+							Dim _file As String = dirPath_ + IO.Path.DirectorySeparatorChar + tbEL_IcRight_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 							Try
 								pbRight.BackColor = Nothing
 								pbRight.Image = Image.FromFile(_file)

@@ -432,7 +432,7 @@ Partial Public Class MenuEditorForm
                                 tbMN1_IcShortcut_File.Enabled = True
                                 tbMN1_IcShortcut_File.Text = lb_MenuEle.InnerXml
                                 Dim lb_path As String
-                                lb_path = dirPath_ + "\" + tbMN1_IcShortcut_File.Text.Replace("/", "\")
+                                lb_path = dirPath_ + IO.Path.DirectorySeparatorChar + tbMN1_IcShortcut_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
                                 Try
                                     pbMenu1_Shortcut.Image = System.Drawing.Image.FromFile(lb_path)
                                 Catch ex As Exception
@@ -480,7 +480,7 @@ Partial Public Class MenuEditorForm
                                 tbMN1_IcUnSel_File.Enabled = True
                                 tbMN1_IcUnSel_File.Text = lb_MenuEle.InnerXml
                                 Dim lb_path As String
-                                lb_path = dirPath_ + "\" + tbMN1_IcUnSel_File.Text.Replace("/", "\")
+                                lb_path = dirPath_ + IO.Path.DirectorySeparatorChar + tbMN1_IcUnSel_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
                             End If
                         Catch ex As Exception
                             cbMN1_IcUnSelected_Internal.Checked = False
@@ -521,7 +521,7 @@ Partial Public Class MenuEditorForm
                                 tbMN1_IcSel_File.Text = lb_MenuEle.InnerXml
 
                                 Dim lb_path As String
-                                lb_path = dirPath_ + "\" + tbMN1_IcSel_File.Text.Replace("/", "\")
+                                lb_path = dirPath_ + IO.Path.DirectorySeparatorChar + tbMN1_IcSel_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 
                             End If
                         Catch ex As Exception
@@ -541,13 +541,13 @@ Partial Public Class MenuEditorForm
                 lb_rootElementNode = tabViever.TabPages(1).Tag
                 Try
 
-                    ' ImageKey is skipped when blank. AccessibleDescription is skipped only when
+                    ' AccessibleName is skipped when blank. AccessibleDescription is skipped only when
                     ' Nothing, so an empty string reaches FromFile, which fails and turns the
                     ' picture red.
-                    If Not IsNothing(lb_btn.ImageKey) AndAlso lb_btn.ImageKey.Trim.Length > 0 Then
+                    If Not IsNothing(lb_btn.AccessibleName) AndAlso lb_btn.AccessibleName.Trim.Length > 0 Then
                         Try
                             pbMenu1_FUS.BackColor = lb_Color
-                            pbMenu1_FUS.Image = System.Drawing.Image.FromFile(lb_btn.ImageKey)
+                            pbMenu1_FUS.Image = System.Drawing.Image.FromFile(lb_btn.AccessibleName)
                         Catch ex As Exception
                             ' A red background marks a picture whose file could not be loaded.
                             pbMenu1_FUS.BackColor = Color.Red

@@ -53,12 +53,12 @@ Partial Public Class MenuEditorForm
     End Sub
 
     ''' <summary>
-    ''' ImageKey holds a file path here, not an ImageList key, and gives the image the button shows
+    ''' AccessibleName holds a file path here (setting Image leaves it alone), and gives the image the button shows
     ''' at rest. Without one, the highlight is restored instead.
     ''' </summary>
     Private Sub mb1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles mb1.MouseLeave, mb2.MouseLeave, mb3.MouseLeave, mb4.MouseLeave, mb5.MouseLeave, mb6.MouseLeave, mb7.MouseLeave, mb8.MouseLeave, mb9.MouseLeave, mb10.MouseLeave, mb11.MouseLeave, mb12.MouseLeave
         Dim mbutton As Button = DirectCast(sender, Button)
-        If Not IsNothing(mbutton.ImageKey) AndAlso mbutton.ImageKey.Length > 0 Then
+        If Not IsNothing(mbutton.AccessibleName) AndAlso mbutton.AccessibleName.Length > 0 Then
             If Not IsNothing(Me.tabViever.TabPages(1).Tag) Then
                 Dim selectedNode As Xml.XmlNode = Me.tabViever.TabPages(1).Tag
                 Try
@@ -66,7 +66,7 @@ Partial Public Class MenuEditorForm
                     If Not strLayout.Equals(STR_MENU_ATTR_LAYOUT_DESKTOPFS) Then
                         Try
                             Dim bc As Color = mbutton.BackColor
-                            mbutton.Image = Image.FromFile(mbutton.ImageKey)
+                            mbutton.Image = Image.FromFile(mbutton.AccessibleName)
                             If bc = Color.Red Then mbutton.BackColor = Nothing Else mbutton.BackColor = bc
                         Catch ex As Exception
                             mbutton.BackColor = Color.Red
@@ -75,7 +75,7 @@ Partial Public Class MenuEditorForm
                     Else
                         Try
                             Dim bc As Color = mbutton.BackColor
-                            Dim img As Image = Image.FromFile(mbutton.ImageKey)
+                            Dim img As Image = Image.FromFile(mbutton.AccessibleName)
                             If bc = Color.Red Then mbutton.BackColor = Nothing Else mbutton.BackColor = bc
                         Catch ex As Exception
                             mbutton.BackColor = Color.Red

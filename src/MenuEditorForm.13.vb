@@ -516,7 +516,7 @@ Partial Public Class MenuEditorForm
     AddIcon("unselected", btnDEL_M1_IC_UNSEL, btnADD_M1_IC_UNSEL, cbMN1_IcUnSelected_Internal, cmbMN1_IcUnSel_SourceId, tbMN1_IcUnSel_File, btnMN1_UnSel_Browse, pbMenu1_FUS)
     If Not IsNothing(obj_) Then
       Dim tmpbtn As Button = obj_
-      tmpbtn.ImageKey = "initial error"
+      tmpbtn.AccessibleName = "initial error"
       tmpbtn.BackColor = Color.Red
     End If
   End Sub

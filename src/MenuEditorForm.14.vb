@@ -51,7 +51,7 @@ Partial Public Class MenuEditorForm
 
         If Not IsNothing(obj_) Then
             Dim nbtn As Button = CType(obj_, Button)
-            nbtn.ImageKey = Nothing
+            nbtn.AccessibleName = Nothing
             ' Only a red background is reset to dark gray; other colours are left as they are.
             If (nbtn.BackColor = Color.Red) Then
                 nbtn.BackColor = Color.DarkGray

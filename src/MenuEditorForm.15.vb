@@ -146,12 +146,12 @@ Partial Public Class MenuEditorForm
                            tbMN1_IcUnSel_File, _
                            btnMN1_UnSel_Browse, _
                            pbMenu1_FUS)
-        ' This is the unselected counterpart and uses the mode 0 markers: ImageKey "initial
+        ' This is the unselected counterpart and uses the mode 0 markers: AccessibleName "initial
         ' error", no image and a red background.
         If m_bFillManual Then
             If Not (IsNothing(obj_)) Then
                 Dim bttn_ As Button = obj_
-                bttn_.ImageKey = "initial error"
+                bttn_.AccessibleName = "initial error"
                 bttn_.Image = Nothing
                 bttn_.BackColor = Color.Red
             End If
@@ -275,7 +275,7 @@ Partial Public Class MenuEditorForm
     ''' <summary>
     ''' Writes the combo text into the id node held in its Tag and colours the preview.
     ''' nAdditionalM1 picks extra marking of the current menu button obj_: -1 none, 0 BackColor
-    ''' and ImageKey, 1 AccessibleDescription.
+    ''' and AccessibleName, 1 AccessibleDescription.
     ''' </summary>
     Private Sub SetIconSourceId(ByVal cbmSourceId As Object, _
                                 ByVal btnSHOW As Object, _
@@ -313,7 +313,7 @@ Partial Public Class MenuEditorForm
                                 If Not (IsNothing(xmlnodeSourceId.InnerXml)) AndAlso (xmlnodeSourceId.InnerXml.Trim.Length > 0) Then
                                     If (nAdditionalM1 = 0) Then
                                         bttn_.BackColor = Color.DarkGray ' Do not delete!
-                                        bttn_.ImageKey = Nothing
+                                        bttn_.AccessibleName = Nothing
                                     End If
                                     If (nAdditionalM1 = 1) Then
                                         bttn_.AccessibleDescription = Nothing
@@ -321,7 +321,7 @@ Partial Public Class MenuEditorForm
                                 Else
                                     If (nAdditionalM1 = 0) Then
                                         bttn_.BackColor = Color.Red ' Do not delete!
-                                        bttn_.ImageKey = "initial error"
+                                        bttn_.AccessibleName = "initial error"
                                     End If
                                     If (nAdditionalM1 = 1) Then
                                         bttn_.AccessibleDescription = "initial error"
@@ -482,7 +482,7 @@ Partial Public Class MenuEditorForm
                             ' For example, dirPath_ "C:\Menu" and a stored "icons/open.png"
                             ' give "C:\Menu\icons\open.png". A missing or undecodable file
                             ' lands in the Catch and shows red with no image.
-                            Dim sLoadFile_ As String = dirPath_ & "\" & xmlnodeFile.InnerXml.Replace("/", "\")
+                            Dim sLoadFile_ As String = dirPath_ & IO.Path.DirectorySeparatorChar & xmlnodeFile.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
                             Dim bshow_forecolor As Color
                             ' Image.FromFile keeps the file open while the image lives, so the
                             ' file stays locked while it is shown on the preview.
@@ -503,13 +503,13 @@ Partial Public Class MenuEditorForm
                             Dim xmlnode_ As XmlNode = bttn_.Tag
                             If Not (IsNothing(xmlnode_)) Then
                                 If Not (IsNothing(xmlnodeFile.InnerXml)) AndAlso (xmlnodeFile.InnerXml.Trim.Length > 0) Then
-                                    Dim sLoadFile_ As String = dirPath_ & "\" & xmlnodeFile.InnerXml.Replace("/", "\")
-                                    ' In mode 0 ImageKey carries the full path, and the Catch
+                                    Dim sLoadFile_ As String = dirPath_ & IO.Path.DirectorySeparatorChar & xmlnodeFile.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
+                                    ' In mode 0 AccessibleName carries the full path, and the Catch
                                     ' below turns the button red when that path cannot be
                                     ' loaded.
                                     If (nAdditionalM1 = 0) Then
                                         bttn_.BackColor = Color.DarkGray ' Do not delete!
-                                        bttn_.ImageKey = sLoadFile_
+                                        bttn_.AccessibleName = sLoadFile_
                                         Try
                                             ' The layout value is lower-cased before the
                                             ' comparison, so STR_MENU_ATTR_LAYOUT_DESKTOPFS only
@@ -531,7 +531,7 @@ Partial Public Class MenuEditorForm
                                 Else
                                     If (nAdditionalM1 = 0) Then
                                         bttn_.BackColor = Color.Red ' Do not delete!
-                                        bttn_.ImageKey = "initial error"
+                                        bttn_.AccessibleName = "initial error"
                                     End If
                                     If (nAdditionalM1 = 1) Then
                                         bttn_.AccessibleDescription = "initial error"
@@ -701,7 +701,7 @@ Partial Public Class MenuEditorForm
                 Dim xiLoadFile As New FileInfo(sLoadFile)
                 ' Strips the folder to leave the bare name, e.g. "D:\Pics\open.png" becomes
                 ' "open.png".
-                Dim sLoadFileFile As String = sLoadFile.Replace(xiLoadFile.DirectoryName & "\", "")
+                Dim sLoadFileFile As String = sLoadFile.Replace(xiLoadFile.DirectoryName & IO.Path.DirectorySeparatorChar, "")
                 Dim bRes_ As Boolean = True
 
                 ' The check ignores case. With dirPath_ "C:\Menu", "c:\menu\open.png" reduces
@@ -710,8 +710,8 @@ Partial Public Class MenuEditorForm
                 ' subfolder and rejected.
                 If (sLoadFile.Trim.ToLower.IndexOf(dirPath_.Trim.ToLower)) >= 0 Then
 
-                    Dim sClearPath As String = (sLoadFile.Trim.ToLower.Replace(dirPath_.Trim.ToLower & "\", ""))
-                    If (sClearPath.IndexOf("\") >= 0) Then
+                    Dim sClearPath As String = (sLoadFile.Trim.ToLower.Replace(dirPath_.Trim.ToLower & IO.Path.DirectorySeparatorChar, ""))
+                    If (sClearPath.IndexOf(IO.Path.DirectorySeparatorChar) >= 0) Then
                         bRes_ = False
                     End If
 
@@ -729,7 +729,7 @@ Partial Public Class MenuEditorForm
                         ' Overwrites any file of the same name already in dirPath_. Afterwards
                         ' only the name is kept, the same as for files that were already in
                         ' the folder.
-                        System.IO.File.Copy(sLoadFile, dirPath_ & "\" & sLoadFileFile, True)
+                        System.IO.File.Copy(sLoadFile, dirPath_ & IO.Path.DirectorySeparatorChar & sLoadFileFile, True)
                         sLoadFile = sLoadFileFile
                     Else
                         ' Declining the copy leaves the text box and the node unchanged.

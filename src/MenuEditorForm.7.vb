@@ -403,7 +403,7 @@ Partial Public Class MenuEditorForm
                                     ' The stored path is relative and uses forward slashes. For
                                     ' example, a dirPath_ of D:\data and a node text of
                                     ' icons/a.png give D:\data\icons\a.png.
-                                    path = dirPath_ + "\" + tbMN3_IcLeft_File.Text.Replace("/", "\")
+                                    path = dirPath_ + IO.Path.DirectorySeparatorChar + tbMN3_IcLeft_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
                                     Try
                                         ' The colour is reset before loading, so red remains only
                                         ' when Image.FromFile fails, such as for a missing file or
@@ -463,7 +463,7 @@ Partial Public Class MenuEditorForm
                                     tbMN3_IcRight_File.Enabled = True
                                     tbMN3_IcRight_File.Text = child.InnerXml
                                     Dim path As String
-                                    path = dirPath_ + "\" + tbMN3_IcRight_File.Text.Replace("/", "\")
+                                    path = dirPath_ + IO.Path.DirectorySeparatorChar + tbMN3_IcRight_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
                                     Try
                                         pbMN3Right.BackColor = Nothing
                                         pbMN3Right.Image = Drawing.Image.FromFile(path)
@@ -520,7 +520,7 @@ Partial Public Class MenuEditorForm
                                     tbMN3_IcShortcut_File.Enabled = True
                                     tbMN3_IcShortcut_File.Text = child.InnerXml
                                     Dim path As String
-                                    path = dirPath_ + "\" + tbMN3_IcShortcut_File.Text.Replace("/", "\")
+                                    path = dirPath_ + IO.Path.DirectorySeparatorChar + tbMN3_IcShortcut_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
                                     Try
                                         pbMN3Shortcut.BackColor = Nothing
                                         pbMN3Shortcut.Image = Drawing.Image.FromFile(path)

@@ -108,7 +108,7 @@ Partial Public Class MenuEditorForm
 									' the text "ic/a.png", this gives "C:\m\ic\a.png". InnerXml
 									' keeps markup escaped, so a "&" in the name arrives as
 									' "&amp;".
-									Dim strFullPath As String = dirPath_ & "\" & xSubn.InnerXml.Replace("/", "\")
+									Dim strFullPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & xSubn.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
 									' Image.FromFile throws on a missing or unreadable file. The
 									' surrounding Try skips that icon.
 									Dim Img As Image = Image.FromFile(strFullPath)
@@ -132,7 +132,7 @@ Partial Public Class MenuEditorForm
 								Dim strIcSourceType As String = xSubn.Attributes(STR_ELEMENT_NODE_ICON_ATTR_SOURCE).Value
 								If strIcSourceType.ToLower.Equals("internal") = True Then
 								Else
-									Dim strFullPath As String = dirPath_ & "\" & xSubn.InnerXml.Replace("/", "\")
+									Dim strFullPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & xSubn.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
 									Dim Img As Image = Image.FromFile(strFullPath)
 									If IsNothing(Img) = False Then
 										tcMenu.ImageList.Images.Add("-0u_-" & xn.Attributes("id").Value, Img)
@@ -418,7 +418,7 @@ Partial Public Class MenuEditorForm
 										cmbMN2_IcSel_SourceId.Text = Nothing
 										tbMN2_IcSel_File.Enabled = True
 										tbMN2_IcSel_File.Text = xSubn.InnerXml
-										Dim strFullPath As String = dirPath_ & "\" & tbMN2_IcSel_File.Text.Replace("/", "\")
+										Dim strFullPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & tbMN2_IcSel_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 
 										Try
 											' The colour is reset before loading, so a red left by
@@ -480,7 +480,7 @@ Partial Public Class MenuEditorForm
 										cmbMN2_IcUnSel_SourceId.Text = Nothing
 										tbMN2_IcUnSel_File.Enabled = True
 										tbMN2_IcUnSel_File.Text = xSubn.InnerXml
-										Dim strFullPath As String = dirPath_ & "\" & tbMN2_IcUnSel_File.Text.Replace("/", "\")
+										Dim strFullPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & tbMN2_IcUnSel_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 
 										Try
 											pbMenu2_FUS.BackColor = initColor

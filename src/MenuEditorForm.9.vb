@@ -157,7 +157,7 @@ Partial Public Class MenuEditorForm
         Me.mb12.BackColor = Color.Empty
 
         ' The grid buttons store data in spare properties. Tag holds the element node,
-        ' AccessibleDescription holds the selected icon path or error, and ImageKey holds the
+        ' AccessibleDescription holds the selected icon path or error, and AccessibleName holds the
         ' unselected one. Clearing all of them keeps a shorter menu from showing items left over
         ' from the previous one.
         Me.mb1.Tag = Nothing
@@ -186,18 +186,18 @@ Partial Public Class MenuEditorForm
         Me.mb11.Image = Nothing
         Me.mb12.Image = Nothing
 
-        Me.mb1.ImageKey = Nothing
-        Me.mb2.ImageKey = Nothing
-        Me.mb3.ImageKey = Nothing
-        Me.mb4.ImageKey = Nothing
-        Me.mb5.ImageKey = Nothing
-        Me.mb6.ImageKey = Nothing
-        Me.mb7.ImageKey = Nothing
-        Me.mb8.ImageKey = Nothing
-        Me.mb9.ImageKey = Nothing
-        Me.mb10.ImageKey = Nothing
-        Me.mb11.ImageKey = Nothing
-        Me.mb12.ImageKey = Nothing
+        Me.mb1.AccessibleName = Nothing
+        Me.mb2.AccessibleName = Nothing
+        Me.mb3.AccessibleName = Nothing
+        Me.mb4.AccessibleName = Nothing
+        Me.mb5.AccessibleName = Nothing
+        Me.mb6.AccessibleName = Nothing
+        Me.mb7.AccessibleName = Nothing
+        Me.mb8.AccessibleName = Nothing
+        Me.mb9.AccessibleName = Nothing
+        Me.mb10.AccessibleName = Nothing
+        Me.mb11.AccessibleName = Nothing
+        Me.mb12.AccessibleName = Nothing
 
         Me.mb1.AccessibleDescription = Nothing
         Me.mb2.AccessibleDescription = Nothing
@@ -269,31 +269,31 @@ Partial Public Class MenuEditorForm
                             Else
                                 Dim sfilename As String = ""
                                 ' The path is relative to dirPath_, with forward slashes turned
-                                ' into backslashes. For example, dirPath_ "C:\menus" and
+                                ' into the platform's separator. On Windows, for example, dirPath_ "C:\menus" and
                                 ' "icons/ok.png" give "C:\menus\icons\ok.png". InnerXml is markup,
                                 ' so an escaped character such as & stays as "&amp;" in the path.
-                                sfilename = dirPath_ + "\" + xmlnodeTmp.InnerXml.Replace("/", "\")
+                                sfilename = dirPath_ + IO.Path.DirectorySeparatorChar + xmlnodeTmp.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
                                 btn_.AccessibleDescription = (sfilename)
                             End If
                         End If
                         If (xmlnodeTmp.Attributes(STR_ELEMENT_NODE_ICON_ATTR_POS).Value.ToLower.Equals("unselected")) Then
                             btn_.FlatStyle = Windows.Forms.FlatStyle.Popup
                             If (xmlnodeTmp.Attributes(STR_ELEMENT_NODE_ICON_ATTR_SOURCE).Value.ToLower.Equals("internal")) Then
-                                btn_.ImageKey = Nothing
+                                btn_.AccessibleName = Nothing
                                 If (Not IsNothing(xmlnodeTmp.InnerXml) AndAlso xmlnodeTmp.InnerXml.Trim.Length > 0) Then
                                     btn_.BackColor = _bgcolor
                                 Else
-                                    ' The unselected-icon result is kept in ImageKey in the same
+                                    ' The unselected-icon result is kept in AccessibleName in the same
                                     ' way, and an empty internal icon also marks the button red.
-                                    btn_.ImageKey = "initial error"
+                                    btn_.AccessibleName = "initial error"
                                     btn_.BackColor = Color.Red
                                 End If
 
                             Else
 
                                 Dim sfilename As String = ""
-                                sfilename = dirPath_ + "\" + xmlnodeTmp.InnerXml.Replace("/", "\")
-                                btn_.ImageKey = (sfilename)
+                                sfilename = dirPath_ + IO.Path.DirectorySeparatorChar + xmlnodeTmp.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
+                                btn_.AccessibleName = (sfilename)
                                 ' For the STR_MENU_ATTR_LAYOUT_DESKTOPFS layout the file is opened
                                 ' only to check that it loads. The button shows no image, and it
                                 ' turns red if Image.FromFile fails. Other layouts put the loaded

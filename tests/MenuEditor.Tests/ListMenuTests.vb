@@ -30,4 +30,22 @@ Public Class ListMenuTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub BrowseForANewShortcutIconFillsTheShortcut()
+        Dim file As String = WriteMenu()
+        System.IO.File.WriteAllText(Path.Combine(Path.GetDirectoryName(file), "pic.png"), "")
+        Dim f As MenuEditorForm = OpenForm(file)
+        Try
+            SelectNode(f, "SubD")
+            f.lvItems.Items(1).Selected = True
+            f.btnADD_M3_IC_Shortcut.PerformClick()
+            Answer = ChooseFile(Path.Combine(Path.GetDirectoryName(file), "pic.png"))
+            f.btnMN3_Shortcut_Browse.PerformClick()
+            Assert.Equal("pic.png", f.tbMN3_IcShortcut_File.Text)
+            Assert.Equal("pic.png", Saved(f).SelectSingleNode("//element[@id='El_D2']/icon[@pos='shortcut']").InnerText)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
 End Class

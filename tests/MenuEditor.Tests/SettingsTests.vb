@@ -5,7 +5,7 @@ Public Class SettingsTests
         Dim f As MenuEditorForm = OpenForm(WriteMenu())
         Try
             Dim target As String = Path.Combine(Path.GetDirectoryName(f.tbFilePath.Text), "new.ml")
-            Answer = SaveAs(target)
+            Answer = ChooseFile(target)
             f.NewblankToolStripMenuItem.PerformClick()
             Assert.True(File.Exists(target))
             Assert.Equal(target, f.tbFilePath.Text)
@@ -23,7 +23,7 @@ Public Class SettingsTests
             CallPrivate(f.MenuStrip1, "OnItemClicked", New ToolStripItemClickedEventArgs(f.FileToolStripMenuItem))
             Dim entry As ToolStripItem = f.CreateToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Standard")
             Dim target As String = Path.Combine(Path.GetDirectoryName(f.tbFilePath.Text), "fromtemplate.ml")
-            Answer = SaveAs(target)
+            Answer = ChooseFile(target)
             entry.PerformClick()
             Assert.Equal(target, f.tbFilePath.Text)
             Assert.Equal({"Messaging", "Settings"}, (From n As TreeNode In f.tvMenu.Nodes(0).Nodes Select n.Text).ToArray())

@@ -73,11 +73,16 @@ Public Module TestMenu
         Return f
     End Function
 
-    ''' <summary>Answers a save dialog with the given file name.</summary>
-    Public Function SaveAs(ByVal file As String) As Action(Of Form)
+    ''' <summary>Answers an open or save dialog with the given file name.</summary>
+    Public Function ChooseFile(ByVal file As String) As Action(Of Form)
         Return Sub(dlg As Form)
-                   Dim box As Control = AllControls(dlg).First(Function(c) TypeOf c Is ComboBox AndAlso c.Text = "menu.ml")
+                   Dim box As Control = AllControls(dlg).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                    box.Text = file
+                   ' let Mono's file view finish its picture thumbnails, whose stop deadlocks otherwise
+                   Dim until As Date = Now.AddSeconds(1)
+                   While Now < until
+                       Application.DoEvents()
+                   End While
                    CType(dlg.AcceptButton, Button).PerformClick()
                End Sub
     End Function
