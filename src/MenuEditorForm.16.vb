@@ -542,17 +542,16 @@ Partial Public Class MenuEditorForm
                             Dim objt As Object
                             objt = obj_
 
-                            ' The xmld node events are detached for the whole clone, remove and
+                            ' The xmld node events are detached for the whole remove and
                             ' insert sequence, so their handlers do not see the in-between states.
                             ' That includes the grid refill and ReloadInnerXml. They are attached
                             ' again only after the XML is final.
                             RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
                             RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                             RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
-                            ' The moved item is a deep copy, and the original nd is left outside
-                            ' the document. Anything still tagged with nd must be re-pointed to
-                            ' the copy, which the tree loop below does for the tree node.
-                            Dim ndParent As System.Xml.XmlNode = nd.CloneNode(True)
+                            ' The node itself is moved, so the tree nodes below it keep tagging
+                            ' nodes of the document.
+                            Dim ndParent As System.Xml.XmlNode = nd
 
                             ndPrnt.RemoveChild(nd)
                             ndPrnt.InsertBefore(ndParent, ndNext)

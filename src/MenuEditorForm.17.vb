@@ -52,16 +52,15 @@ Partial Public Class MenuEditorForm
                             ' button is used for focus or redraw afterwards.
                             Dim obj_t_ As Object = obj_
                             ' The document change handlers are detached while the element is
-                            ' cloned, removed and reinserted, and the tree is then adjusted by
+                            ' removed and reinserted, and the tree is then adjusted by
                             ' hand below. Every path that detaches them must reattach them.
                             RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
                             RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                             RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                            ' The element is moved as a deep clone, so the old node is detached
-                            ' and the tree node that pointed to it must be re-pointed to xmlNew.
-                            ' The tree loop below still finds it by the old reference.
-                            Dim xmlNew As XmlNode = xml_setEl.CloneNode(True)
+                            ' The element node itself is moved, so everything below it stays in
+                            ' the document.
+                            Dim xmlNew As XmlNode = xml_setEl
                             xmlParent.RemoveChild(xml_setEl)
                             xmlParent.InsertAfter(xmlNew, xmln_move)
 
@@ -487,7 +486,7 @@ Partial Public Class MenuEditorForm
                 RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                 RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                Dim xmlNew As XmlNode = xmlSel.CloneNode(True)
+                Dim xmlNew As XmlNode = xmlSel
                 xmlParent.RemoveChild(xmlSel)
                 xmlParent.InsertBefore(xmlNew, xmlEl)
 
@@ -550,7 +549,7 @@ Partial Public Class MenuEditorForm
                 RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                 RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                Dim xmlNew As XmlNode = xmlSel.CloneNode(True)
+                Dim xmlNew As XmlNode = xmlSel
                 xmlParent.RemoveChild(xmlSel)
                 xmlParent.InsertAfter(xmlNew, xmlEl)
 

@@ -371,17 +371,16 @@ Partial Public Class MenuEditorForm
                                 bMoveOne = True
                             End If
 
-                            ' Document events are detached for the whole clone, remove and insert
+                            ' Document events are detached for the whole remove and insert
                             ' sequence, so none of the three xmld handlers runs for these edits.
                             ' They are reattached only after ReloadInnerXml.
                             RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
                             RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                             RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                            ' The deep clone becomes the moved node, but the tab page and tree
-                            ' node tags still point at the old node, so the tree search further
-                            ' down must match on xml_pC, not xml_R.
-                            Dim xml_R As XmlNode = xml_pC.CloneNode(True)
+                            ' The node itself is moved, so xml_R and xml_pC are the same node and
+                            ' the tags below it stay in the document.
+                            Dim xml_R As XmlNode = xml_pC
                             xml_pP.RemoveChild(xml_pC)
                             xml_pP.InsertBefore(xml_R, xml_)
 
@@ -510,7 +509,7 @@ Partial Public Class MenuEditorForm
                             RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                             RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                            Dim xml_R As XmlNode = xml_pC.CloneNode(True)
+                            Dim xml_R As XmlNode = xml_pC
                             xml_pP.RemoveChild(xml_pC)
                             xml_pP.InsertAfter(xml_R, xml_)
 

@@ -168,10 +168,9 @@ Partial Public Class MenuEditorForm
                             RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
                             RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                             RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
-                            ' The original node is replaced by a deep clone, so the tree node Tag
-                            ' still points at the detached original until the loop below retags
-                            ' it.
-                            Dim xmlCloned As XmlNode = xmlItem.CloneNode(True)
+                            ' The node itself is moved, so the tree nodes below it keep tagging
+                            ' nodes of the document.
+                            Dim xmlCloned As XmlNode = xmlItem
                             xmlItemParent.RemoveChild(xmlItem)
                             xmlItemParent.InsertBefore(xmlCloned, xmlItemChangeWith)
                             Dim indexInsert As Object = lvItems.SelectedIndices(0)
@@ -261,9 +260,9 @@ Partial Public Class MenuEditorForm
                             RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
                             RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                             RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
-                            Dim xmlCloned As XmlNode = xmlItem.CloneNode(True)
+                            Dim xmlCloned As XmlNode = xmlItem
                             xmlItemParent.RemoveChild(xmlItem)
-                            ' The clone goes directly after the next element, so any non-element
+                            ' The node goes directly after the next element, so any non-element
                             ' nodes between the two stay in front of it.
                             xmlItemParent.InsertAfter(xmlCloned, xmlItemOf)
                             Dim indexInsert As Object = lvItems.SelectedIndices(0)

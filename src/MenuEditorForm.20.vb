@@ -302,14 +302,13 @@ Partial Public Class MenuEditorForm
                 nodeDragged.Remove()
                 nodeTarget.Parent.Nodes.Insert(indexDest, nodeDragged)
 
-                ' The XML node is moved as a clone. The tree node's Tag has to follow the clone,
-                ' or later edits through the Tag would hit the detached original.
-                Dim xnode_dragged_clone As System.Xml.XmlNode = xnodeDragged.Clone()
+                ' The XML node itself is moved, so the tags below it stay in the document.
+                Dim xnode_dragged_clone As System.Xml.XmlNode = xnodeDragged
                 xnodeDraggedParent.RemoveChild(xnodeDragged)
 
                 'Insert VS InsertAfter
                 If indexSrc < indexDest Then
-                    If (nodeDragged.Parent Is nodeTarget.Parent) Then
+                    If (xnodeDraggedParent Is xnodeTargetParent) Then
                         xnodeTargetParent.InsertAfter(xnode_dragged_clone, xnodeTarget)
                     Else
                         xnodeTargetParent.InsertBefore(xnode_dragged_clone, xnodeTarget)
@@ -326,7 +325,7 @@ Partial Public Class MenuEditorForm
                 nodeDragged.Remove()
                 nodeTarget.Nodes.Add(nodeDragged)
 
-                Dim xnode_dragged_clone As System.Xml.XmlNode = xnodeDragged.Clone()
+                Dim xnode_dragged_clone As System.Xml.XmlNode = xnodeDragged
                 xnodeDraggedParent.RemoveChild(xnodeDragged)
                 xnodeTarget.AppendChild(xnode_dragged_clone)
                 nodeDragged.Tag = xnode_dragged_clone 'IMPORTANT
