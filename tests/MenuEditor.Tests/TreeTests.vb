@@ -1,9 +1,26 @@
 Public Class TreeTests
 
-    ''' <summary>Drops a tree node on another through the tree's DragDrop handler, as a mouse drop does.</summary>
+    ''' <summary>Drags a tree node onto another through the tree's drag handlers, as the mouse does.</summary>
     Private Sub Drop(ByVal f As MenuEditorForm, ByVal dragged As TreeNode, ByVal target As TreeNode)
         Dim p As Drawing.Point = f.tvMenu.PointToScreen(New Drawing.Point(target.Bounds.X + 2, target.Bounds.Y + 2))
-        CallPrivate(f, "tvMenu_DragDrop", f.tvMenu, New DragEventArgs(New DataObject(dragged), 0, p.X, p.Y, DragDropEffects.Move, DragDropEffects.Move))
+        Dim e As New DragEventArgs(New DataObject(dragged), 0, p.X, p.Y, DragDropEffects.Move, DragDropEffects.None)
+        CallPrivate(f, "tvMenu_DragEnter", f.tvMenu, e)
+        CallPrivate(f, "tvMenu_DragOver", f.tvMenu, e)
+        CallPrivate(f, "tvMenu_DragDrop", f.tvMenu, e)
+    End Sub
+
+    <Fact>
+    Public Sub DragMenuOntoChildlessElementMakesItItsSubMenu()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            Drop(f, FindNode(f.tvMenu.Nodes, "SubB"), FindNode(f.tvMenu.Nodes, "El_C"))
+            Assert.Equal("SubB", FindNode(f.tvMenu.Nodes, "El_C").Nodes(0).Text)
+            Dim d As XmlDocument = Saved(f)
+            Assert.NotNull(d.SelectSingleNode("//element[@id='El_C']/menu[@id='SubB']/element[@id='El_B1']"))
+            Assert.Null(d.SelectSingleNode("//element[@id='El_B']/menu"))
+        Finally
+            f.Close()
+        End Try
     End Sub
 
     <Fact>
