@@ -34,7 +34,7 @@ Public Class IconTests
             Assert.NotNull(f.pbSelected.Image)
             Assert.NotEqual(Color.Red, f.pbSelected.BackColor)
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -52,7 +52,7 @@ Public Class IconTests
             Assert.Equal("far.png", f.tbEL_IcSel_File.Text)
             Assert.Equal("far.png", Saved(f).SelectSingleNode("//element[@id='E']/icon").InnerText)
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -69,7 +69,7 @@ Public Class IconTests
             Assert.NotEqual(Color.Red, f.pbMenu1_FS.BackColor)
             Assert.NotNull(f.pbMenu1_FUS.Image)
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 

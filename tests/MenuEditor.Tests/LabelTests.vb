@@ -9,7 +9,7 @@ Public Class LabelTests
             Assert.Contains("textid=""TXT_CAMERA""", f.tbInnerXml.Text)
             Assert.Equal("TXT_CAMERA", Saved(f).SelectSingleNode("//element[@id='El_A']/label/@textid").Value)
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -28,7 +28,7 @@ Public Class LabelTests
             Assert.NotNull(label.Attributes("textid"))
             Assert.Null(label.SelectSingleNode("text"))
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 

@@ -13,7 +13,7 @@ Public Class ListMenuTests
             Assert.Equal(ids, (From n As TreeNode In subMenu.Nodes Select n.Text).ToArray())
             Assert.Equal(3, f.lvItems.Items.Count)
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -26,7 +26,7 @@ Public Class ListMenuTests
             Dim added As XmlNode = Saved(f).SelectSingleNode("//menu[@id='SubD']/element[@id='ItemID_1']")
             Assert.Equal({"left"}, (From i As XmlNode In added.SelectNodes("icon") Select i.Attributes("pos").Value).ToArray())
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -44,7 +44,7 @@ Public Class ListMenuTests
             Assert.Equal("pic.png", f.tbMN3_IcShortcut_File.Text)
             Assert.Equal("pic.png", Saved(f).SelectSingleNode("//element[@id='El_D2']/icon[@pos='shortcut']").InnerText)
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 

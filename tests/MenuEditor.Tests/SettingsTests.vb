@@ -12,7 +12,7 @@ Public Class SettingsTests
             Assert.Equal("MainMenu", f.tvMenu.Nodes(0).Text)
             Assert.Equal(0, f.tvMenu.Nodes(0).Nodes.Count)
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -28,7 +28,7 @@ Public Class SettingsTests
             Assert.Equal(target, f.tbFilePath.Text)
             Assert.Equal({"Messaging", "Settings"}, (From n As TreeNode In f.tvMenu.Nodes(0).Nodes Select n.Text).ToArray())
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -50,7 +50,7 @@ Public Class SettingsTests
             Dim x As XmlNode = Saved(f).SelectSingleNode("//menu[@id='SubB']/element[@id='Radio_AccessoryHook_Id']")
             Assert.Equal("internal", x.SelectSingleNode("link/@type").Value)
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -68,7 +68,7 @@ Public Class SettingsTests
             Assert.Contains("ICON_SETTINGS_UNSEL", f.cmbMN2_IcUnSel_SourceId.Items.Cast(Of String))
             Assert.Contains("Camera", f.tbMenu3_ElementId.Items.Cast(Of String))
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 

@@ -11,7 +11,7 @@ Public Class StartTests
             Assert.Equal(2, root.Nodes(1).Nodes(0).Nodes.Count)
             Assert.Contains("Load File:", f.rtbXMLLoaderLog.Text)
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -22,7 +22,7 @@ Public Class StartTests
             f.InfoToolStripMenuItem.PerformClick()
             Assert.Contains("About MenuEditor", Messages)
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -32,7 +32,56 @@ Public Class StartTests
         Try
             Assert.Equal(1, FindNode(f.tvMenu.Nodes, "S").Nodes.Count)
         Finally
-            f.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OpenShowsTheChosenFile()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            Dim other As String = WriteMenu("<mml><menu id=""Other""><element id=""O1"" /></menu></mml>")
+            Answer = ChooseFile(other)
+            f.OpenToolStripMenuItem.PerformClick()
+            Assert.Equal(other, f.tbFilePath.Text)
+            Assert.Equal("Other", f.tvMenu.Nodes(0).Text)
+            Assert.Contains("Load File: " & other, f.rtbXMLLoaderLog.Text)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SaveAndSaveToWriteTheEditedDocument()
+        Dim file As String = WriteMenu()
+        Dim f As MenuEditorForm = OpenForm(file)
+        Try
+            CallPrivate(f, "tvMenu_AfterLabelEdit", f.tvMenu, New NodeLabelEditEventArgs(FindNode(f.tvMenu.Nodes, "El_A"), "Renamed"))
+            f.SaveToolStripMenuItem.PerformClick()
+            Assert.Contains("id=""Renamed""", System.IO.File.ReadAllText(file))
+            Dim copy As String = Path.Combine(Path.GetDirectoryName(file), "copy.ml")
+            Answer = ChooseFile(copy)
+            f.SaveToToolStripMenuItem.PerformClick()
+            Assert.Contains("id=""Renamed""", System.IO.File.ReadAllText(copy))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AppliedInnerXmlRebuildsTheNodeAndEditsAreLogged()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            Dim subMenu As TreeNode = SelectNode(f, "SubB")
+            f.tbInnerXml.Text = "<element id=""X1""><label type=""name""><text>x</text></label></element>"
+            f.btnSaveInnerXml.PerformClick()
+            Assert.Equal({"X1"}, (From n As TreeNode In subMenu.Nodes Select n.Text).ToArray())
+            Assert.NotNull(Saved(f).SelectSingleNode("//menu[@id='SubB']/element[@id='X1']"))
+            SelectNode(f, "El_C")
+            f.DeleteToolStripMenuItem.PerformClick()
+            Assert.Contains("Action: Remove", f.rtbXMLLoaderLog.Text)
+        Finally
+            f.Dispose()
         End Try
     End Sub
 

@@ -13,7 +13,7 @@ Public Class TabMenuTests
             Assert.Equal(ids, (From n As TreeNode In subMenu.Nodes Select n.Text).ToArray())
             Assert.Equal(4, f.tcMenu.TabCount)
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -26,7 +26,7 @@ Public Class TabMenuTests
             f.tcMenu.SelectedIndex = 1
             Assert.Equal("", f.tbMN2_LbName_Text.Text)
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -39,7 +39,7 @@ Public Class TabMenuTests
             Assert.False(f.tbMN2_IcUnSel_File.Enabled)
             Assert.False(f.btnMN2_UnSel_Browse.Enabled)
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 

@@ -36,6 +36,7 @@ Public Module TestMenu
     ''' <summary>Captions of the message boxes that the closer below has closed.</summary>
     Public Messages As New List(Of String)
     Private WithEvents closer As Timer
+    Private seen As New HashSet(Of Form)
 
     ''' <summary>Set by a test to answer its next dialog itself instead of closing it.</summary>
     Public Answer As Action(Of Form)
@@ -46,7 +47,8 @@ Public Module TestMenu
     ''' </summary>
     Private Sub closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles closer.Tick
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If open.Modal Then
+            ' a dialog is answered on the tick after it is first seen, once Mono has set it up
+            If open.Modal AndAlso Not seen.Add(open) Then
                 Messages.Add(open.Text)
                 If Answer IsNot Nothing AndAlso open.GetType().Name <> "MessageBoxForm" Then
                     Dim a As Action(Of Form) = Answer

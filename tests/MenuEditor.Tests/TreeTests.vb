@@ -19,7 +19,7 @@ Public Class TreeTests
             Assert.NotNull(d.SelectSingleNode("//element[@id='El_C']/menu[@id='SubB']/element[@id='El_B1']"))
             Assert.Null(d.SelectSingleNode("//element[@id='El_B']/menu"))
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -36,7 +36,7 @@ Public Class TreeTests
             Assert.Null(d.SelectSingleNode("//element[@id='El_B1']"))
             Assert.NotNull(d.SelectSingleNode("//element[@id='El_B2']"))
         Finally
-            f.Close()
+            f.Dispose()
         End Try
     End Sub
 
@@ -49,7 +49,67 @@ Public Class TreeTests
             Assert.Equal({"El_D1", "El_B1", "El_D2"}, shown)
             Assert.Equal(shown, (From n As XmlNode In Saved(f).SelectNodes("//menu[@id='SubD']/element") Select n.Attributes("id").Value).ToArray())
         Finally
-            f.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DeleteChildsEmptiesTheNode()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            Dim subMenu As TreeNode = SelectNode(f, "SubB")
+            f.DeleteChildToolStripMenuItem.PerformClick()
+            Assert.Equal(0, subMenu.Nodes.Count)
+            Assert.Null(Saved(f).SelectSingleNode("//menu[@id='SubB']/element"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CreateSubMenuOffersEachLayout()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            Dim items As ToolStripMenuItem() = {f.DesktopTopMenuGFX2ToolStripMenuItem, f.DesktopFullScreenToolStripMenuItem,
+                f.DesktopSmallToolStripMenuItem, f.DesktopMediumToolStripMenuItem, f.DesktopLargeToolStripMenuItem, f.TabMenuToolStripMenuItem,
+                f.SingleRowToolStripMenuItem, f.TwoRowToolStripMenuItem, f.TwoRowLargeToolStripMenuItem, f.TwoRowHighlightToolStripMenuItem}
+            For Each item As ToolStripMenuItem In items
+                Dim element As TreeNode = SelectNode(f, "El_C")
+                item.PerformClick()
+                Assert.Equal(1, element.Nodes.Count)
+                Assert.Equal(item.Text, Saved(f).SelectSingleNode("//element[@id='El_C']/menu/@layout").Value)
+                f.tvMenu.SelectedNode = element
+                f.DeleteChildToolStripMenuItem.PerformClick()
+            Next
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CreateElementNewAddsAnElementToTheMenu()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            Dim subMenu As TreeNode = SelectNode(f, "SubB")
+            f.NewToolStripMenuItem.PerformClick()
+            Assert.Equal(3, subMenu.Nodes.Count)
+            Dim id As String = subMenu.Nodes(2).Text
+            Assert.NotNull(Saved(f).SelectSingleNode("//menu[@id='SubB']/element[@id='" & id & "']/label[@type='name']"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LabelEditRenamesTheElement()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            Dim node As TreeNode = SelectNode(f, "El_A")
+            CallPrivate(f, "tvMenu_AfterLabelEdit", f.tvMenu, New NodeLabelEditEventArgs(node, "First"))
+            Assert.Equal("First", f.tbEL_Id.Text)
+            Assert.Equal("First", Saved(f).SelectSingleNode("/mml/menu/element").Attributes("id").Value)
+        Finally
+            f.Dispose()
         End Try
     End Sub
 
