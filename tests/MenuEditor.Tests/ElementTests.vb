@@ -97,4 +97,23 @@ Public Class ElementTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub IconIsAddedSwitchedToInternalGivenAnIdAndDeleted()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            SelectNode(f, "El_C")
+            f.btnADD_EL_IC_LEFT.PerformClick()
+            Assert.Equal("file", Saved(f).SelectSingleNode("//element[@id='El_C']/icon[@pos='left']/@source").Value)
+            f.cbEL_IcLeft_Internal.Checked = True
+            f.cmbEL_IcLeft_SourceId.SelectedItem = "ICON_LEFT_CALL"
+            Dim icon As XmlNode = Saved(f).SelectSingleNode("//element[@id='El_C']/icon[@pos='left']")
+            Assert.Equal("internal", icon.Attributes("source").Value)
+            Assert.Equal("ICON_LEFT_CALL", icon.InnerText)
+            f.btnDEL_EL_IC_LEFT.PerformClick()
+            Assert.Null(Saved(f).SelectSingleNode("//element[@id='El_C']/icon[@pos='left']"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -73,4 +73,16 @@ Public Class IconTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub HoveredPreviewTellsTheImageSize()
+        Dim f As MenuEditorForm = OpenForm(WriteIconMenu())
+        Try
+            SelectNode(f, "E")
+            CallPrivate(f.pbSelected, "OnMouseEnter", EventArgs.Empty)
+            Assert.Equal("Size: {Width=8, Height=8}", f.ttImage.GetToolTip(f.pbSelected))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -48,4 +48,39 @@ Public Class ListMenuTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ListKeysAndOperationsEditAndNavigate()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu(NestedMenu("List", "TwoRow")))
+        Try
+            SelectNode(f, "List")
+            f.lvItems.Items(0).Selected = True
+            Assert.Equal("T1", f.tbMenu3_ElementId.Text)
+            CallPrivate(f.lvItems, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            Assert.Equal("Inner", f.tvMenu.SelectedNode.Text)
+            CallPrivate(f.lvItems, "OnKeyDown", New KeyEventArgs(Keys.Back))
+            Assert.Equal("List", f.tvMenu.SelectedNode.Text)
+            f.cmbMenu3_Layout.SelectedItem = "SingleRow"
+            Assert.Equal("SingleRow", Saved(f).SelectSingleNode("//menu[@id='List']/@layout").Value)
+            f.lvItems.Items(1).Selected = True
+            f.btnMenu3_GoToElement.PerformClick()
+            Assert.Equal("T2", f.tvMenu.SelectedNode.Text)
+            SelectNode(f, "List")
+            f.lvItems.Items(0).Selected = True
+            f.btM3_Down.PerformClick()
+            Assert.Equal({"T2", "T1"}, (From n As XmlNode In Saved(f).SelectNodes("//menu[@id='List']/element") Select n.Attributes("id").Value).ToArray())
+            f.lvItems.Items(1).Selected = True
+            f.btnM3_DelChilds.PerformClick()
+            Assert.Null(Saved(f).SelectSingleNode("//menu[@id='Inner']"))
+            f.lvItems.Items(0).Selected = True
+            CallPrivate(f.lvItems, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+            Assert.Equal(1, Saved(f).SelectNodes("//menu[@id='List']/element").Count)
+            f.btnM3_DelAll.PerformClick()
+            Assert.Equal(0, Saved(f).SelectNodes("//menu[@id='List']/element").Count)
+            f.btnM3_DelCurMenu.PerformClick()
+            Assert.Null(Saved(f).SelectSingleNode("//menu[@id='List']"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class

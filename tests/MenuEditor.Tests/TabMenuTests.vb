@@ -43,4 +43,35 @@ Public Class TabMenuTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TabOperationsEditAndNavigate()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu(NestedMenu("Tabs", "TabMenu")))
+        Try
+            SelectNode(f, "Tabs")
+            Assert.Equal("T1", f.tbMenu2_ElementId.Text)
+            Assert.Equal("One", f.tbMN2_LbName_Text.Text)
+            f.btnMN2_Enter.PerformClick()
+            Assert.Equal("Inner", f.tvMenu.SelectedNode.Text)
+            f.btnMN3_Back.PerformClick()
+            f.tcMenu.SelectedIndex = 1
+            f.btnMenu2_GoToElement.PerformClick()
+            Assert.Equal("T2", f.tvMenu.SelectedNode.Text)
+            SelectNode(f, "Tabs")
+            f.tcMenu.SelectedIndex = 1
+            f.btM2_UP.PerformClick()
+            Assert.Equal({"T2", "T1"}, (From n As XmlNode In Saved(f).SelectNodes("//menu[@id='Tabs']/element") Select n.Attributes("id").Value).ToArray())
+            f.tcMenu.SelectedIndex = 1
+            f.btnM2_DelChilds.PerformClick()
+            Assert.Null(Saved(f).SelectSingleNode("//menu[@id='Inner']"))
+            f.btnM2_Del.PerformClick()
+            Assert.Equal(1, Saved(f).SelectNodes("//menu[@id='Tabs']/element").Count)
+            f.btnM2_DelAll.PerformClick()
+            Assert.Equal(0, Saved(f).SelectNodes("//menu[@id='Tabs']/element").Count)
+            f.btnM2_DelCurMenu.PerformClick()
+            Assert.Null(Saved(f).SelectSingleNode("//menu[@id='Tabs']"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class

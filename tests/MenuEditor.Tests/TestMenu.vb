@@ -25,6 +25,13 @@ Public Module TestMenu
         "<element id=""El_D2""><label type=""name"" textid=""TXT_D2"" /></element></menu></element>" &
         "</menu></mml>"
 
+    ''' <summary>A menu whose sub menu has two elements, the first with a list menu inside.</summary>
+    Public Function NestedMenu(ByVal id As String, ByVal layout As String) As String
+        Return "<mml><menu id=""M""><element id=""E""><menu id=""" & id & """ layout=""" & layout & """>" &
+            "<element id=""T1""><label type=""name""><text>One</text></label><menu id=""Inner"" layout=""SingleRow""><element id=""I1"" /></menu></element>" &
+            "<element id=""T2""><label type=""name""><text>Two</text></label></element></menu></element></menu></mml>"
+    End Function
+
     Public Function WriteMenu(Optional ByVal xml As String = SampleMenu) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "menutest_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
