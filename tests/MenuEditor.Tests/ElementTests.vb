@@ -87,7 +87,7 @@ Public Class ElementTests
         Try
             Dim node As TreeNode = SelectNode(f, "El_B")
             f.btnEl_Down.PerformClick()
-            Assert.Equal({"El_A", "El_C", "El_B", "El_D"}, (From n As XmlNode In Saved(f).SelectNodes("/mml/menu/element") Select n.Attributes("id").Value).ToArray())
+            Assert.Equal({"El_A", "El_C", "El_B", "El_D"}, SavedIds(f, "MainMenu"))
             f.btnEl_DelChilds.PerformClick()
             Assert.Null(Saved(f).SelectSingleNode("//element[@id='El_B']/menu"))
             f.btnBackToParent.PerformClick()

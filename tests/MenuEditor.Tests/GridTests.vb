@@ -9,10 +9,6 @@ Public Class GridTests
         "<element id=""G3""><label type=""name""><text>Three</text></label></element>" &
         "</menu></element></menu></mml>"
 
-    Private Function Ids(ByVal f As MenuEditorForm) As String()
-        Return (From n As XmlNode In Saved(f).SelectNodes("//menu[@id='Grid']/element") Select n.Attributes("id").Value).ToArray()
-    End Function
-
     <Fact>
     Public Sub ClickedButtonIsEditedAndEnterBackAndGoToNavigate()
         Dim f As MenuEditorForm = OpenForm(WriteMenu(GridMenu))
@@ -68,21 +64,21 @@ Public Class GridTests
             SelectNode(f, "Grid")
             f.mb2.PerformClick()
             f.btnM1_Insert.PerformClick()
-            Assert.Equal({"G1", "ButtonID_1", "G2", "G3"}, Ids(f))
+            Assert.Equal({"G1", "ButtonID_1", "G2", "G3"}, SavedIds(f, "Grid"))
             f.btnM1_Add.PerformClick()
-            Assert.Equal({"G1", "ButtonID_1", "G2", "G3", "ButtonID_2"}, Ids(f))
+            Assert.Equal({"G1", "ButtonID_1", "G2", "G3", "ButtonID_2"}, SavedIds(f, "Grid"))
             f.mb1.PerformClick()
             f.btM1_Down.PerformClick()
-            Assert.Equal({"ButtonID_1", "G1", "G2", "G3", "ButtonID_2"}, Ids(f))
+            Assert.Equal({"ButtonID_1", "G1", "G2", "G3", "ButtonID_2"}, SavedIds(f, "Grid"))
             f.btnM1_DelChilds.PerformClick()
             Assert.Null(Saved(f).SelectSingleNode("//element[@id='G1']/menu"))
             f.btM1_UP.PerformClick()
-            Assert.Equal({"G1", "ButtonID_1", "G2", "G3", "ButtonID_2"}, Ids(f))
+            Assert.Equal({"G1", "ButtonID_1", "G2", "G3", "ButtonID_2"}, SavedIds(f, "Grid"))
             f.mb5.PerformClick()
             f.btnM1_Del.PerformClick()
-            Assert.Equal({"G1", "ButtonID_1", "G2", "G3"}, Ids(f))
+            Assert.Equal({"G1", "ButtonID_1", "G2", "G3"}, SavedIds(f, "Grid"))
             f.btnM1_DelAll.PerformClick()
-            Assert.Empty(Ids(f))
+            Assert.Empty(SavedIds(f, "Grid"))
             f.btnM1_DelCurMenu.PerformClick()
             Assert.Null(Saved(f).SelectSingleNode("//menu[@id='Grid']"))
             Assert.Equal(0, FindNode(f.tvMenu.Nodes, "E").Nodes.Count)

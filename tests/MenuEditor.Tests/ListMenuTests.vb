@@ -8,7 +8,7 @@ Public Class ListMenuTests
             Assert.Equal(3, f.tabViever.SelectedIndex)
             f.lvItems.Items(1).Selected = True
             f.btnM3_Insert.PerformClick()
-            Dim ids As String() = (From n As XmlNode In Saved(f).SelectNodes("//menu[@id='SubD']/element") Select n.Attributes("id").Value).ToArray()
+            Dim ids As String() = SavedIds(f, "SubD")
             Assert.Equal({"El_D1", "ItemID_1", "El_D2"}, ids)
             Assert.Equal(ids, (From n As TreeNode In subMenu.Nodes Select n.Text).ToArray())
             Assert.Equal(3, f.lvItems.Items.Count)
@@ -67,7 +67,7 @@ Public Class ListMenuTests
             SelectNode(f, "List")
             f.lvItems.Items(0).Selected = True
             f.btM3_Down.PerformClick()
-            Assert.Equal({"T2", "T1"}, (From n As XmlNode In Saved(f).SelectNodes("//menu[@id='List']/element") Select n.Attributes("id").Value).ToArray())
+            Assert.Equal({"T2", "T1"}, SavedIds(f, "List"))
             f.lvItems.Items(1).Selected = True
             f.btnM3_DelChilds.PerformClick()
             Assert.Null(Saved(f).SelectSingleNode("//menu[@id='Inner']"))

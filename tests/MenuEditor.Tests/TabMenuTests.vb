@@ -8,7 +8,7 @@ Public Class TabMenuTests
             Assert.Equal(2, f.tabViever.SelectedIndex)
             f.btnM2_Insert.PerformClick()
             f.btnM2_Add.PerformClick()
-            Dim ids As String() = (From n As XmlNode In Saved(f).SelectNodes("//menu[@id='SubB']/element") Select n.Attributes("id").Value).ToArray()
+            Dim ids As String() = SavedIds(f, "SubB")
             Assert.Equal({"TabID_1", "El_B1", "El_B2", "TabID_2"}, ids)
             Assert.Equal(ids, (From n As TreeNode In subMenu.Nodes Select n.Text).ToArray())
             Assert.Equal(4, f.tcMenu.TabCount)
@@ -59,7 +59,7 @@ Public Class TabMenuTests
             SelectNode(f, "Tabs")
             f.tcMenu.SelectedIndex = 1
             f.btM2_UP.PerformClick()
-            Assert.Equal({"T2", "T1"}, (From n As XmlNode In Saved(f).SelectNodes("//menu[@id='Tabs']/element") Select n.Attributes("id").Value).ToArray())
+            Assert.Equal({"T2", "T1"}, SavedIds(f, "Tabs"))
             f.tcMenu.SelectedIndex = 1
             f.btnM2_DelChilds.PerformClick()
             Assert.Null(Saved(f).SelectSingleNode("//menu[@id='Inner']"))

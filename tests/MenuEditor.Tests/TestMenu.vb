@@ -74,6 +74,7 @@ Public Module TestMenu
         If closer IsNot Nothing Then closer.Dispose()
         closer = New Timer With {.Interval = 50, .Enabled = True}
         Messages.Clear()
+        seen.Clear()
         Answer = Nothing
         Dim f As New MenuEditorForm
         f.Show()
@@ -118,6 +119,11 @@ Public Module TestMenu
         f.tvMenu.SelectedNode = FindNode(f.tvMenu.Nodes, text)
         Application.DoEvents()
         Return f.tvMenu.SelectedNode
+    End Function
+
+    ''' <summary>The ids of the elements of a menu, in the order the saved file holds them.</summary>
+    Public Function SavedIds(ByVal f As MenuEditorForm, ByVal menuId As String) As String()
+        Return (From n As XmlNode In Saved(f).SelectNodes("//menu[@id='" & menuId & "']/element") Select n.Attributes("id").Value).ToArray()
     End Function
 
     Public Function Saved(ByVal f As MenuEditorForm) As XmlDocument

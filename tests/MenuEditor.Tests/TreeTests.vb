@@ -47,7 +47,7 @@ Public Class TreeTests
             Drop(f, FindNode(f.tvMenu.Nodes, "El_B1"), FindNode(f.tvMenu.Nodes, "El_D2"))
             Dim shown As String() = (From n As TreeNode In FindNode(f.tvMenu.Nodes, "SubD").Nodes Select n.Text).ToArray()
             Assert.Equal({"El_D1", "El_B1", "El_D2"}, shown)
-            Assert.Equal(shown, (From n As XmlNode In Saved(f).SelectNodes("//menu[@id='SubD']/element") Select n.Attributes("id").Value).ToArray())
+            Assert.Equal(shown, SavedIds(f, "SubD"))
         Finally
             f.Dispose()
         End Try
