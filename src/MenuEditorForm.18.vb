@@ -252,6 +252,9 @@ Partial Public Class MenuEditorForm
                                             tcMenu.SelectedIndex = tcMenu.TabCount - 1
                                         End If
                                     End If
+                                    ' The re-select need not raise SelectedIndexChanged (Mono keeps the
+                                    ' index), so the panel is filled from the selected tab, or cleared.
+                                    GetDataFromTab()
 
                                     ReloadInnerXml()
 

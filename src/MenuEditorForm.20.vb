@@ -500,7 +500,7 @@ Partial Public Class MenuEditorForm
                     ' Without a tagged target the menu is detached, so the right-click shows
                     ' nothing.
                     lvItems.ContextMenuStrip = Nothing
-                Else
+                ElseIf Not IsNothing(oBtn) Then
                     oBtn.ContextMenuStrip = Nothing
                 End If
             End If

@@ -74,4 +74,31 @@ Public Class TabMenuTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub RightClickOnAnEmptyTabStripShowsNothing()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu("<mml><menu id=""M""><element id=""E""><menu id=""T"" layout=""TabMenu"" /></element></menu></mml>"))
+        Try
+            SelectNode(f, "T")
+            CallPrivate(f, "tcMenu_MouseDown", f.tcMenu, New MouseEventArgs(MouseButtons.Right, 1, 20, 10, 0))
+            Assert.Null(f.tcMenu.ContextMenuStrip)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DeleteOfTheMiddleTabShowsTheNextTab()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu("<mml><menu id=""M""><element id=""E""><menu id=""T"" layout=""TabMenu"">" &
+            "<element id=""T1"" /><element id=""T2"" /><element id=""T3"" /></menu></element></menu></mml>"))
+        Try
+            SelectNode(f, "T")
+            f.tcMenu.SelectedIndex = 1
+            f.btnM2_Del.PerformClick()
+            Assert.Equal({"T1", "T3"}, SavedIds(f, "T"))
+            Assert.Equal("T3", f.tbMenu2_ElementId.Text)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class
