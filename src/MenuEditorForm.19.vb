@@ -362,8 +362,9 @@ Partial Public Class MenuEditorForm
 
     Private Sub lnkSE_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkSE.LinkClicked
         ' Relies on UseShellExecute, which is True by default in .NET Framework, to open the
-        ' address in the default browser.
+        ' address in the default browser. Off Windows the address is handed to xdg-open by name.
         Dim psi As New ProcessStartInfo("http://www.sony-ericsson.ru/forums2/index.php?showforum=82")
+        If Environment.OSVersion.Platform = PlatformID.Unix Then psi = New ProcessStartInfo("xdg-open", psi.FileName)
         Dim proc As New Process
         proc.StartInfo = psi
         proc.Start()

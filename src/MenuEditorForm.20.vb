@@ -389,7 +389,9 @@ Partial Public Class MenuEditorForm
 
     Private Sub lnkCustMenu_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkCustMenu.LinkClicked
         'Cust Menu
-        Process.Start("http://menus.example/content/content.php?content.5")
+        Dim psi As New ProcessStartInfo("http://menus.example/content/content.php?content.5")
+        If Environment.OSVersion.Platform = PlatformID.Unix Then psi = New ProcessStartInfo("xdg-open", psi.FileName)
+        Process.Start(psi)
     End Sub
 
     ''' <summary>

@@ -85,4 +85,29 @@ Public Class StartTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub CustomMenuLinkHandsItsUrlToTheOpener()
+        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
+        While Not File.Exists(Path.Combine(root, "stubs", "xdg-open"))
+            root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
+        End While
+        Dim log As String = Path.GetTempFileName()
+        Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Path.Combine(root, "stubs") & Path.PathSeparator & oldPath)
+        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            CallPrivate(f, "lnkCustMenu_LinkClicked", f.lnkCustMenu, Nothing)
+            Dim until As Date = Now.AddSeconds(10)
+            While File.ReadAllText(log) = "" AndAlso Now < until
+                Threading.Thread.Sleep(100)
+            End While
+            Assert.Equal("http://menus.example/content/content.php?content.5", File.ReadAllText(log).Trim())
+        Finally
+            Environment.SetEnvironmentVariable("PATH", oldPath)
+            Environment.SetEnvironmentVariable("XDG_OPEN_LOG", Nothing)
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class
