@@ -180,9 +180,8 @@ Partial Public Class MenuEditorForm
 						If _value.ToLower().Equals("internal") Then
 							cbEL_IcSelected_Internal.Checked = True
 							cmbEL_IcSel_SourceId.Enabled = True
-							' InnerXml keeps markup and entities raw, so "&amp;" is shown as
-							' written.
-							cmbEL_IcSel_SourceId.Text = obj.InnerXml
+							' InnerText gives the plain text, so a stored "&amp;" is shown as "&".
+							cmbEL_IcSel_SourceId.Text = obj.InnerText
 							tbEL_IcSel_File.Enabled = False
 							tbEL_IcSel_File.Text = Nothing
 							btnEL_Sel_Browse.Enabled = False
@@ -192,7 +191,7 @@ Partial Public Class MenuEditorForm
 							cmbEL_IcSel_SourceId.Enabled = False
 							cmbEL_IcSel_SourceId.Text = Nothing
 							tbEL_IcSel_File.Enabled = True
-							tbEL_IcSel_File.Text = obj.InnerXml
+							tbEL_IcSel_File.Text = obj.InnerText
 							' The content is taken relative to dirPath_, with "/" turned into "\".
 							' For example, dirPath_ "C:\m" and "ic/a.png" give "C:\m\ic\a.png".
 							Dim _file As String = dirPath_ + IO.Path.DirectorySeparatorChar + tbEL_IcSel_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
@@ -232,7 +231,7 @@ Partial Public Class MenuEditorForm
 						If _value.ToLower().Equals("internal") Then
 							cbEL_IcUnSelected_Internal.Checked = True
 							cmbEL_IcUnSel_SourceId.Enabled = True
-							cmbEL_IcUnSel_SourceId.Text = obj.InnerXml
+							cmbEL_IcUnSel_SourceId.Text = obj.InnerText
 							tbEL_IcUnSel_File.Enabled = False
 							tbEL_IcUnSel_File.Text = Nothing
 							btnEL_UnSel_Browse.Enabled = False
@@ -241,7 +240,7 @@ Partial Public Class MenuEditorForm
 							cmbEL_IcUnSel_SourceId.Enabled = False
 							cmbEL_IcUnSel_SourceId.Text = Nothing
 							tbEL_IcUnSel_File.Enabled = True
-							tbEL_IcUnSel_File.Text = obj.InnerXml
+							tbEL_IcUnSel_File.Text = obj.InnerText
 							Dim _file As String = dirPath_ + IO.Path.DirectorySeparatorChar + tbEL_IcUnSel_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 							btnEL_UnSel_Browse.Enabled = True
 							Try
@@ -276,7 +275,7 @@ Partial Public Class MenuEditorForm
 						If _value.ToLower().Equals("internal") Then
 							cbEL_IcUnShortcut_Internal.Checked = True
 							cmbEL_IcShortcut_SourceId.Enabled = True
-							cmbEL_IcShortcut_SourceId.Text = obj.InnerXml
+							cmbEL_IcShortcut_SourceId.Text = obj.InnerText
 							tbEL_IcShortcut_File.Enabled = False
 							tbEL_IcShortcut_File.Text = Nothing
 							btnEL_Shortcut_Browse.Enabled = False
@@ -286,7 +285,7 @@ Partial Public Class MenuEditorForm
 							cmbEL_IcShortcut_SourceId.Enabled = False
 							cmbEL_IcShortcut_SourceId.Text = Nothing
 							tbEL_IcShortcut_File.Enabled = True
-							tbEL_IcShortcut_File.Text = obj.InnerXml
+							tbEL_IcShortcut_File.Text = obj.InnerText
 							Dim _file As String = dirPath_ + IO.Path.DirectorySeparatorChar + tbEL_IcShortcut_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 							Try
 								pbShortcut.BackColor = Nothing
@@ -320,7 +319,7 @@ Partial Public Class MenuEditorForm
 						If _value.ToLower().Equals("internal") Then
 							cbEL_IcLeft_Internal.Checked = True
 							cmbEL_IcLeft_SourceId.Enabled = True
-							cmbEL_IcLeft_SourceId.Text = obj.InnerXml
+							cmbEL_IcLeft_SourceId.Text = obj.InnerText
 							tbEL_IcLeft_File.Enabled = False
 							tbEL_IcLeft_File.Text = Nothing
 							btnEL_Left_Browse.Enabled = False
@@ -330,7 +329,7 @@ Partial Public Class MenuEditorForm
 							cmbEL_IcLeft_SourceId.Enabled = False
 							cmbEL_IcLeft_SourceId.Text = Nothing
 							tbEL_IcLeft_File.Enabled = True
-							tbEL_IcLeft_File.Text = obj.InnerXml
+							tbEL_IcLeft_File.Text = obj.InnerText
 							Dim _file As String = dirPath_ + IO.Path.DirectorySeparatorChar + tbEL_IcLeft_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 							Try
 								pbLeft.BackColor = Nothing
@@ -364,7 +363,7 @@ Partial Public Class MenuEditorForm
 						If _value.ToLower().Equals("internal") Then
 							cbEL_IcRight_Internal.Checked = True
 							cmbEL_IcRight_SourceId.Enabled = True
-							cmbEL_IcRight_SourceId.Text = obj.InnerXml
+							cmbEL_IcRight_SourceId.Text = obj.InnerText
 							tbEL_IcRight_File.Enabled = False
 							tbEL_IcRight_File.Text = Nothing
 							btnEL_Right_Browse.Enabled = False
@@ -374,7 +373,7 @@ Partial Public Class MenuEditorForm
 							cmbEL_IcRight_SourceId.Enabled = False
 							cmbEL_IcRight_SourceId.Text = Nothing
 							tbEL_IcRight_File.Enabled = True
-							tbEL_IcRight_File.Text = obj.InnerXml
+							tbEL_IcRight_File.Text = obj.InnerText
 							Dim _file As String = dirPath_ + IO.Path.DirectorySeparatorChar + tbEL_IcRight_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 							Try
 								pbRight.BackColor = Nothing
@@ -421,7 +420,7 @@ Partial Public Class MenuEditorForm
 						tbEL_LbName_Text.Enabled = True
 						For Each ch_node As XmlNode In obj.ChildNodes()
 							If ch_node.Name.ToLower.Equals("text") Then
-								tbEL_LbName_Text.Text = ch_node.InnerXml
+								tbEL_LbName_Text.Text = ch_node.InnerText
 							End If
 						Next
 					End Try
@@ -448,7 +447,7 @@ Partial Public Class MenuEditorForm
 						tbEL_LbHelp_Text.Enabled = True
 						For Each ch_node As XmlNode In obj.ChildNodes()
 							If ch_node.Name.ToLower.Equals("text") Then
-								tbEL_LbHelp_Text.Text = ch_node.InnerXml
+								tbEL_LbHelp_Text.Text = ch_node.InnerText
 							End If
 						Next
 					End Try
@@ -475,7 +474,7 @@ Partial Public Class MenuEditorForm
 						tbEL_LbUnav_Text.Enabled = True
 						For Each ch_node As XmlNode In obj.ChildNodes()
 							If ch_node.Name.ToLower.Equals("text") Then
-								tbEL_LbUnav_Text.Text = ch_node.InnerXml
+								tbEL_LbUnav_Text.Text = ch_node.InnerText
 							End If
 						Next
 					End Try

@@ -387,9 +387,9 @@ Partial Public Class MenuEditorForm
                             ' several, the last one wins.
                             For Each lb_menuChild In lb_MenuEle.ChildNodes
                                 If lb_menuChild.Name.ToLower.Equals("text") Then
-                                    ' InnerXml keeps entities and markup in their escaped form, so
-                                    ' the box shows the raw XML content.
-                                    tbMN1_LbName_Text.Text = lb_menuChild.InnerXml
+                                    ' InnerText gives the plain text, with entities such as "&amp;"
+                                    ' shown as "&".
+                                    tbMN1_LbName_Text.Text = lb_menuChild.InnerText
                                 End If
                             Next
                         End Try
@@ -419,7 +419,7 @@ Partial Public Class MenuEditorForm
                                 ' With an internal source, the node's inner XML is the source id.
                                 ' Otherwise it is a file path, shown as written, with "/"
                                 ' separators.
-                                cmbMN1_IcShortcut_SourceId.Text = lb_MenuEle.InnerXml
+                                cmbMN1_IcShortcut_SourceId.Text = lb_MenuEle.InnerText
                                 If Not IsNothing(cmbMN1_IcShortcut_SourceId.Text) AndAlso cmbMN1_IcShortcut_SourceId.Text.Trim.Length > 0 Then
                                 End If
                                 tbMN1_IcShortcut_File.Enabled = False
@@ -430,7 +430,7 @@ Partial Public Class MenuEditorForm
                                 cmbMN1_IcShortcut_SourceId.Enabled = False
                                 cmbMN1_IcShortcut_SourceId.Text = Nothing
                                 tbMN1_IcShortcut_File.Enabled = True
-                                tbMN1_IcShortcut_File.Text = lb_MenuEle.InnerXml
+                                tbMN1_IcShortcut_File.Text = lb_MenuEle.InnerText
                                 Dim lb_path As String
                                 lb_path = dirPath_ + IO.Path.DirectorySeparatorChar + tbMN1_IcShortcut_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
                                 Try
@@ -467,7 +467,7 @@ Partial Public Class MenuEditorForm
                                 btnMN1_UnSel_Browse.Enabled = False
                                 cbMN1_IcUnSelected_Internal.Checked = True
                                 cmbMN1_IcUnSel_SourceId.Enabled = True
-                                cmbMN1_IcUnSel_SourceId.Text = lb_MenuEle.InnerXml
+                                cmbMN1_IcUnSel_SourceId.Text = lb_MenuEle.InnerText
                                 If Not IsNothing(cmbMN1_IcUnSel_SourceId.Text) AndAlso cmbMN1_IcUnSel_SourceId.Text.Trim.Length > 0 Then
                                 End If
                                 tbMN1_IcUnSel_File.Enabled = False
@@ -478,7 +478,7 @@ Partial Public Class MenuEditorForm
                                 cmbMN1_IcUnSel_SourceId.Enabled = False
                                 cmbMN1_IcUnSel_SourceId.Text = Nothing
                                 tbMN1_IcUnSel_File.Enabled = True
-                                tbMN1_IcUnSel_File.Text = lb_MenuEle.InnerXml
+                                tbMN1_IcUnSel_File.Text = lb_MenuEle.InnerText
                                 Dim lb_path As String
                                 lb_path = dirPath_ + IO.Path.DirectorySeparatorChar + tbMN1_IcUnSel_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
                             End If
@@ -509,7 +509,7 @@ Partial Public Class MenuEditorForm
                                 btnMN1_Sel_Browse.Enabled = False
                                 cbMN1_IcSelected_Internal.Checked = True
                                 cmbMN1_IcSel_SourceId.Enabled = True
-                                cmbMN1_IcSel_SourceId.Text = lb_MenuEle.InnerXml
+                                cmbMN1_IcSel_SourceId.Text = lb_MenuEle.InnerText
                                 tbMN1_IcSel_File.Enabled = False
                                 tbMN1_IcSel_File.Text = Nothing
                             Else
@@ -518,7 +518,7 @@ Partial Public Class MenuEditorForm
                                 cmbMN1_IcSel_SourceId.Enabled = False
                                 cmbMN1_IcSel_SourceId.Text = Nothing
                                 tbMN1_IcSel_File.Enabled = True
-                                tbMN1_IcSel_File.Text = lb_MenuEle.InnerXml
+                                tbMN1_IcSel_File.Text = lb_MenuEle.InnerText
 
                                 Dim lb_path As String
                                 lb_path = dirPath_ + IO.Path.DirectorySeparatorChar + tbMN1_IcSel_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)

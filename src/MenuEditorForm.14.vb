@@ -494,10 +494,10 @@ Partial Public Class MenuEditorForm
                 If nLabelNode.HasChildNodes Then
                     Dim nLabelText As XmlNode = nLabelNode.Item("text")
                     If Not IsNothing(nLabelText) Then
-                        If (Not nLabelText.InnerXml = ntxbText.Text) Then
-                            ' InnerXml parses the entry as markup, so tags typed here become child
-                            ' nodes of the text element.
-                            nLabelText.InnerXml = ntxbText.Text
+                        If (Not nLabelText.InnerText = ntxbText.Text) Then
+                            ' InnerText stores the entry as plain text, so "&" and "<" are
+                            ' escaped in the file.
+                            nLabelText.InnerText = ntxbText.Text
                             ReloadInnerXml()
                         End If
                     End If

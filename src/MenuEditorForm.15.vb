@@ -290,10 +290,9 @@ Partial Public Class MenuEditorForm
                 ' SelectedIndexChanged and Validating both call this for one edit. The
                 ' equality check makes the second call do nothing, so ReloadInnerXml and the
                 ' marker updates run once per real change.
-                If Not (xmlnodeSourceId.InnerXml = cmbSourceId.Text) Then
-                    ' Assigning InnerXml parses the text as XML markup, so an id containing
-                    ' "<" or "&" that is not well formed raises XmlException.
-                    xmlnodeSourceId.InnerXml = cmbSourceId.Text
+                If Not (xmlnodeSourceId.InnerText = cmbSourceId.Text) Then
+                    ' InnerText stores the id as plain text, so "<" or "&" are escaped.
+                    xmlnodeSourceId.InnerText = cmbSourceId.Text
                     ' A blank or whitespace-only id counts as missing and shows red.
                     If Not (IsNothing(xmlnodeSourceId.InnerXml)) AndAlso (xmlnodeSourceId.InnerXml.Trim.Length > 0) Then
                         ' A Color that is never assigned is Color.Empty. Giving it to
@@ -474,15 +473,15 @@ Partial Public Class MenuEditorForm
             If Not (IsNothing(txtbFile.Tag)) Then
                 Dim xmlnodeFile As XmlNode = txtbFile.Tag
 
-                If Not (xmlnodeFile.InnerXml = txtbFile.Text) Then
+                If Not (xmlnodeFile.InnerText = txtbFile.Text) Then
                     SetIconFile = True
-                    xmlnodeFile.InnerXml = txtbFile.Text
+                    xmlnodeFile.InnerText = txtbFile.Text
                     If Not (IsNothing(xmlnodeFile.InnerXml)) AndAlso (xmlnodeFile.InnerXml.Trim.Length > 0) Then
                         Try
                             ' For example, dirPath_ "C:\Menu" and a stored "icons/open.png"
                             ' give "C:\Menu\icons\open.png". A missing or undecodable file
                             ' lands in the Catch and shows red with no image.
-                            Dim sLoadFile_ As String = dirPath_ & IO.Path.DirectorySeparatorChar & xmlnodeFile.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
+                            Dim sLoadFile_ As String = dirPath_ & IO.Path.DirectorySeparatorChar & xmlnodeFile.InnerText.Replace("/", IO.Path.DirectorySeparatorChar)
                             Dim bshow_forecolor As Color
                             ' Image.FromFile keeps the file open while the image lives, so the
                             ' file stays locked while it is shown on the preview.
@@ -503,7 +502,7 @@ Partial Public Class MenuEditorForm
                             Dim xmlnode_ As XmlNode = bttn_.Tag
                             If Not (IsNothing(xmlnode_)) Then
                                 If Not (IsNothing(xmlnodeFile.InnerXml)) AndAlso (xmlnodeFile.InnerXml.Trim.Length > 0) Then
-                                    Dim sLoadFile_ As String = dirPath_ & IO.Path.DirectorySeparatorChar & xmlnodeFile.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
+                                    Dim sLoadFile_ As String = dirPath_ & IO.Path.DirectorySeparatorChar & xmlnodeFile.InnerText.Replace("/", IO.Path.DirectorySeparatorChar)
                                     ' In mode 0 AccessibleName carries the full path, and the Catch
                                     ' below turns the button red when that path cannot be
                                     ' loaded.

@@ -87,10 +87,10 @@ Partial Public Class MenuEditorForm
             If m_bFillManual Then
                 Dim nd As System.Xml.XmlNode = DirectCast(tbMenu1_Accelerator.Tag, System.Xml.XmlNode)
                 ' SelectedIndexChanged and Validating both write the same value. The comparison
-                ' keeps the second call from reloading again. The text is assigned as InnerXml, so
-                ' it is parsed as markup: "<" or "&" become markup, and malformed text throws.
-                If nd.InnerXml <> tbMenu1_Accelerator.Text Then
-                    nd.InnerXml = tbMenu1_Accelerator.Text
+                ' keeps the second call from reloading again. The text is stored as InnerText, so
+                ' "<" and "&" are escaped in the file.
+                If nd.InnerText <> tbMenu1_Accelerator.Text Then
+                    nd.InnerText = tbMenu1_Accelerator.Text
                     ReloadInnerXml()
                 End If
             End If
@@ -101,8 +101,8 @@ Partial Public Class MenuEditorForm
         If Not IsNothing(tbMenu1_Accelerator.Tag) Then
             If m_bFillManual Then
                 Dim nd As System.Xml.XmlNode = DirectCast(tbMenu1_Accelerator.Tag, System.Xml.XmlNode)
-                If nd.InnerXml <> tbMenu1_Accelerator.Text Then
-                    nd.InnerXml = tbMenu1_Accelerator.Text
+                If nd.InnerText <> tbMenu1_Accelerator.Text Then
+                    nd.InnerText = tbMenu1_Accelerator.Text
                     ReloadInnerXml()
                 End If
             End If

@@ -324,7 +324,7 @@ Partial Public Class MenuEditorForm
                                 Try
                                     Dim sType As String = poNode.Attributes(STR_ELEMENT_NODE_ICON_ATTR_SOURCE).Value
                                     If sType.ToLower.Equals("internal") Then Exit Try
-                                    Dim sPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & poNode.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
+                                    Dim sPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & poNode.InnerText.Replace("/", IO.Path.DirectorySeparatorChar)
                                     Dim im As System.Drawing.Image = System.Drawing.Image.FromFile(sPath)
                                     If Not IsNothing(im) Then
                                         lvItems.StateImageList.Images.Add(lNode.Attributes("id").Value, im)
@@ -337,7 +337,7 @@ Partial Public Class MenuEditorForm
                                 Try
                                     Dim sType As String = poNode.Attributes(STR_ELEMENT_NODE_ICON_ATTR_SOURCE).Value
                                     If sType.ToLower.Equals("internal") Then Continue For
-                                    Dim sPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & poNode.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
+                                    Dim sPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & poNode.InnerText.Replace("/", IO.Path.DirectorySeparatorChar)
                                     Dim im As System.Drawing.Image = System.Drawing.Image.FromFile(sPath)
                                     If Not IsNothing(im) Then
                                         lvItems.SmallImageList.Images.Add(lNode.Attributes("id").Value, im)

@@ -379,7 +379,7 @@ Partial Public Class MenuEditorForm
                                     cmbMN3_IcLeft_SourceId.Enabled = True
                                     ' For an internal icon the node's inner XML is the source id.
                                     ' An empty or blank id marks the picture box red.
-                                    cmbMN3_IcLeft_SourceId.Text = child.InnerXml
+                                    cmbMN3_IcLeft_SourceId.Text = child.InnerText
                                     If IsNothing(cmbMN3_IcLeft_SourceId.Text) _
                                     OrElse cmbMN3_IcLeft_SourceId.Text.Trim.Length = 0 Then
                                         pbMN3Left.BackColor = Drawing.Color.Red
@@ -398,7 +398,7 @@ Partial Public Class MenuEditorForm
                                     tbMN3_IcLeft_File.Enabled = True
                                     ' For a file icon the inner XML holds the file path, shown as
                                     ' stored before being turned into a full path below.
-                                    tbMN3_IcLeft_File.Text = child.InnerXml
+                                    tbMN3_IcLeft_File.Text = child.InnerText
                                     Dim path As String
                                     ' The stored path is relative and uses forward slashes. For
                                     ' example, a dirPath_ of D:\data and a node text of
@@ -444,7 +444,7 @@ Partial Public Class MenuEditorForm
                                     btnMN3_Right_Browse.Enabled = False
                                     cbMN3_IcRight_Internal.Checked = True
                                     cmbMN3_IcRight_SourceId.Enabled = True
-                                    cmbMN3_IcRight_SourceId.Text = child.InnerXml
+                                    cmbMN3_IcRight_SourceId.Text = child.InnerText
                                     If IsNothing(cmbMN3_IcRight_SourceId.Text) _
                                     OrElse cmbMN3_IcRight_SourceId.Text.Trim.Length = 0 Then
                                         pbMN3Right.BackColor = Drawing.Color.Red
@@ -461,7 +461,7 @@ Partial Public Class MenuEditorForm
                                     cmbMN3_IcRight_SourceId.Text = Nothing
 
                                     tbMN3_IcRight_File.Enabled = True
-                                    tbMN3_IcRight_File.Text = child.InnerXml
+                                    tbMN3_IcRight_File.Text = child.InnerText
                                     Dim path As String
                                     path = dirPath_ + IO.Path.DirectorySeparatorChar + tbMN3_IcRight_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
                                     Try
@@ -501,7 +501,7 @@ Partial Public Class MenuEditorForm
                                     btnMN3_Shortcut_Browse.Enabled = False
                                     cbMN3_IcShortcut_Internal.Checked = True
                                     cmbMN3_IcShortcut_SourceId.Enabled = True
-                                    cmbMN3_IcShortcut_SourceId.Text = child.InnerXml
+                                    cmbMN3_IcShortcut_SourceId.Text = child.InnerText
                                     If IsNothing(cmbMN3_IcShortcut_SourceId.Text) _
                                     OrElse cmbMN3_IcShortcut_SourceId.Text.Trim.Length = 0 Then
                                         pbMN3Shortcut.BackColor = Drawing.Color.Red
@@ -518,7 +518,7 @@ Partial Public Class MenuEditorForm
                                     cmbMN3_IcShortcut_SourceId.Text = Nothing
 
                                     tbMN3_IcShortcut_File.Enabled = True
-                                    tbMN3_IcShortcut_File.Text = child.InnerXml
+                                    tbMN3_IcShortcut_File.Text = child.InnerText
                                     Dim path As String
                                     path = dirPath_ + IO.Path.DirectorySeparatorChar + tbMN3_IcShortcut_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
                                     Try
@@ -585,7 +585,7 @@ Partial Public Class MenuEditorForm
                                 ' none, the box keeps the empty text ClearM3 gave it.
                                 For Each par As XmlNode In child.ChildNodes
                                     If par.Name.ToLower.Equals("text") Then
-                                        tbMN3_LbName_Text.Text = par.InnerXml
+                                        tbMN3_LbName_Text.Text = par.InnerText
                                     End If
                                 Next
 
@@ -624,7 +624,7 @@ Partial Public Class MenuEditorForm
 
                                 For Each par As XmlNode In child.ChildNodes
                                     If par.Name.ToLower.Equals("text") Then
-                                        tbMN3_LbHelp_Text.Text = par.InnerXml
+                                        tbMN3_LbHelp_Text.Text = par.InnerText
                                     End If
                                 Next
 
@@ -664,7 +664,7 @@ Partial Public Class MenuEditorForm
 
                                 For Each par As XmlNode In child.ChildNodes
                                     If par.Name.ToLower.Equals("text") Then
-                                        tbMN3_LbUnav_Text.Text = par.InnerXml
+                                        tbMN3_LbUnav_Text.Text = par.InnerText
                                     End If
                                 Next
 

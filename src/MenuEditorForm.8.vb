@@ -105,10 +105,9 @@ Partial Public Class MenuEditorForm
 								Else
 									' The icon text is a path relative to dirPath_, with forward
 									' slashes turned into backslashes. With dirPath_ "C:\m" and
-									' the text "ic/a.png", this gives "C:\m\ic\a.png". InnerXml
-									' keeps markup escaped, so a "&" in the name arrives as
-									' "&amp;".
-									Dim strFullPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & xSubn.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
+									' the text "ic/a.png", this gives "C:\m\ic\a.png". InnerText
+									' turns a stored "&amp;" back into "&".
+									Dim strFullPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & xSubn.InnerText.Replace("/", IO.Path.DirectorySeparatorChar)
 									' Image.FromFile throws on a missing or unreadable file. The
 									' surrounding Try skips that icon.
 									Dim Img As Image = Image.FromFile(strFullPath)
@@ -132,7 +131,7 @@ Partial Public Class MenuEditorForm
 								Dim strIcSourceType As String = xSubn.Attributes(STR_ELEMENT_NODE_ICON_ATTR_SOURCE).Value
 								If strIcSourceType.ToLower.Equals("internal") = True Then
 								Else
-									Dim strFullPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & xSubn.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
+									Dim strFullPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & xSubn.InnerText.Replace("/", IO.Path.DirectorySeparatorChar)
 									Dim Img As Image = Image.FromFile(strFullPath)
 									If IsNothing(Img) = False Then
 										tcMenu.ImageList.Images.Add("-0u_-" & xn.Attributes("id").Value, Img)
@@ -367,7 +366,7 @@ Partial Public Class MenuEditorForm
 								tbMN2_LbName_Text.Enabled = True
 								For Each Lbm As XmlNode In xSubn.ChildNodes
 									If Lbm.Name.ToLower.Equals("text") Then
-										tbMN2_LbName_Text.Text = Lbm.InnerXml
+										tbMN2_LbName_Text.Text = Lbm.InnerText
 									End If
 								Next
 							End Try
@@ -398,7 +397,7 @@ Partial Public Class MenuEditorForm
 										btnMN2_Sel_Browse.Enabled = False
 										cbMN2_IcSelected_Internal.Checked = True
 										cmbMN2_IcSel_SourceId.Enabled = True
-										cmbMN2_IcSel_SourceId.Text = xSubn.InnerXml
+										cmbMN2_IcSel_SourceId.Text = xSubn.InnerText
 										' Red marks an internal icon with an empty or blank source
 										' ID.
 										If IsNothing(cmbMN2_IcSel_SourceId.Text) = True OrElse _
@@ -417,7 +416,7 @@ Partial Public Class MenuEditorForm
 										cmbMN2_IcSel_SourceId.Enabled = False
 										cmbMN2_IcSel_SourceId.Text = Nothing
 										tbMN2_IcSel_File.Enabled = True
-										tbMN2_IcSel_File.Text = xSubn.InnerXml
+										tbMN2_IcSel_File.Text = xSubn.InnerText
 										Dim strFullPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & tbMN2_IcSel_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 
 										Try
@@ -462,7 +461,7 @@ Partial Public Class MenuEditorForm
 										btnMN2_UnSel_Browse.Enabled = False
 										cbMN2_IcUnSelected_Internal.Checked = True
 										cmbMN2_IcUnSel_SourceId.Enabled = True
-										cmbMN2_IcUnSel_SourceId.Text = xSubn.InnerXml
+										cmbMN2_IcUnSel_SourceId.Text = xSubn.InnerText
 										If IsNothing(cmbMN2_IcUnSel_SourceId.Text) = True OrElse _
 										cmbMN2_IcUnSel_SourceId.Text.Trim.Length = 0 Then
 											pbMenu2_FUS.BackColor = Color.Red
@@ -479,7 +478,7 @@ Partial Public Class MenuEditorForm
 										cmbMN2_IcUnSel_SourceId.Enabled = False
 										cmbMN2_IcUnSel_SourceId.Text = Nothing
 										tbMN2_IcUnSel_File.Enabled = True
-										tbMN2_IcUnSel_File.Text = xSubn.InnerXml
+										tbMN2_IcUnSel_File.Text = xSubn.InnerText
 										Dim strFullPath As String = dirPath_ & IO.Path.DirectorySeparatorChar & tbMN2_IcUnSel_File.Text.Replace("/", IO.Path.DirectorySeparatorChar)
 
 										Try

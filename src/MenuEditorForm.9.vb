@@ -270,9 +270,9 @@ Partial Public Class MenuEditorForm
                                 Dim sfilename As String = ""
                                 ' The path is relative to dirPath_, with forward slashes turned
                                 ' into the platform's separator. On Windows, for example, dirPath_ "C:\menus" and
-                                ' "icons/ok.png" give "C:\menus\icons\ok.png". InnerXml is markup,
-                                ' so an escaped character such as & stays as "&amp;" in the path.
-                                sfilename = dirPath_ + IO.Path.DirectorySeparatorChar + xmlnodeTmp.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
+                                ' "icons/ok.png" give "C:\menus\icons\ok.png". InnerText turns
+                                ' an escaped character such as "&amp;" back into "&" in the path.
+                                sfilename = dirPath_ + IO.Path.DirectorySeparatorChar + xmlnodeTmp.InnerText.Replace("/", IO.Path.DirectorySeparatorChar)
                                 btn_.AccessibleDescription = (sfilename)
                             End If
                         End If
@@ -292,7 +292,7 @@ Partial Public Class MenuEditorForm
                             Else
 
                                 Dim sfilename As String = ""
-                                sfilename = dirPath_ + IO.Path.DirectorySeparatorChar + xmlnodeTmp.InnerXml.Replace("/", IO.Path.DirectorySeparatorChar)
+                                sfilename = dirPath_ + IO.Path.DirectorySeparatorChar + xmlnodeTmp.InnerText.Replace("/", IO.Path.DirectorySeparatorChar)
                                 btn_.AccessibleName = (sfilename)
                                 ' For the STR_MENU_ATTR_LAYOUT_DESKTOPFS layout the file is opened
                                 ' only to check that it loads. The button shows no image, and it
@@ -398,7 +398,7 @@ Partial Public Class MenuEditorForm
 
                 Me.tbMenu1_Accelerator.Enabled = True
                 Me.tbMenu1_Accelerator.Tag = (xmlnodeTmp)
-                Me.tbMenu1_Accelerator.Text = (xmlnodeTmp.InnerXml)
+                Me.tbMenu1_Accelerator.Text = (xmlnodeTmp.InnerText)
 
             End If
             If xmlnodeTmp.Name.ToLower.Equals("highlight") Then

@@ -52,6 +52,9 @@ Public Class GridTests
             Assert.Equal("DesktopSmall", menu.Attributes("layout").Value)
             Assert.Equal("MapToKeypad", menu.SelectSingleNode("accelerator").InnerText)
             Assert.Equal("2", menu.SelectSingleNode("highlight").InnerText)
+            f.tbMenu1_Accelerator.Text = "Key & <Pad>"
+            CallPrivate(f.tbMenu1_Accelerator, "OnValidating", New System.ComponentModel.CancelEventArgs())
+            Assert.Equal("Key & <Pad>", Saved(f).SelectSingleNode("//menu[@id='Grid2']/accelerator").InnerText)
         Finally
             f.Dispose()
         End Try

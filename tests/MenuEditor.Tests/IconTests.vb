@@ -39,6 +39,24 @@ Public Class IconTests
     End Sub
 
     <Fact>
+    Public Sub FileNameWithAmpersandIsStoredAndShownAgain()
+        Dim f As MenuEditorForm = OpenForm(WriteIconMenu())
+        Try
+            WritePng(Path.Combine(Path.GetDirectoryName(f.tbFilePath.Text), "a&b.png"))
+            SelectNode(f, "E")
+            f.tbEL_IcSel_File.Text = "a&b.png"
+            CallPrivate(f.tbEL_IcSel_File, "OnValidating", New System.ComponentModel.CancelEventArgs())
+            Assert.Equal("a&b.png", Saved(f).SelectSingleNode("//element[@id='E']/icon").InnerText)
+            SelectNode(f, "Grid")
+            SelectNode(f, "E")
+            Assert.Equal("a&b.png", f.tbEL_IcSel_File.Text)
+            Assert.NotNull(f.pbSelected.Image)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub BrowseCopiesAFileFromElsewhereAndWritesItsBareName()
         Dim f As MenuEditorForm = OpenForm(WriteIconMenu())
         Try

@@ -32,4 +32,21 @@ Public Class LabelTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TypedTextIsStoredAsPlainText()
+        Dim f As MenuEditorForm = OpenForm(WriteMenu())
+        Try
+            SelectNode(f, "El_B")
+            f.tbEL_LbName_Text.Text = "Fish & <Chips>"
+            CallPrivate(f.tbEL_LbName_Text, "OnValidating", New System.ComponentModel.CancelEventArgs())
+            SelectNode(f, "El_A")
+            SelectNode(f, "El_B")
+            Assert.Equal("Fish & <Chips>", f.tbEL_LbName_Text.Text)
+            CallPrivate(f.tbEL_LbName_Text, "OnValidating", New System.ComponentModel.CancelEventArgs())
+            Assert.Equal("Fish & <Chips>", Saved(f).SelectSingleNode("//element[@id='El_B']/label/text").InnerText)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class
