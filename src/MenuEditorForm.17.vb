@@ -118,13 +118,21 @@ Partial Public Class MenuEditorForm
             If Not IsNothing(tvMenu.SelectedNode.Tag) Then
                 If MsgBox("Do you realy set Inner Xml for selected item?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     Dim xmlel As Xml.XmlNode = tvMenu.SelectedNode.Tag
+                    ' The text is parsed apart from the document first, so a text that is not
+                    ' well formed changes nothing and stays in the box to be corrected.
+                    Try
+                        Dim xmlCheck As Xml.XmlDocumentFragment = New Xml.XmlDocument().CreateDocumentFragment()
+                        xmlCheck.InnerXml = tbInnerXml.Text
+                    Catch ex As Xml.XmlException
+                        MsgBox(ex.Message, MsgBoxStyle.Critical, "MenuEditor")
+                        Exit Sub
+                    End Try
                     RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
                     RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                     RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
                     trSelBeforeNode = Nothing
                     ' The child tree nodes are cleared before InnerXml is replaced and are rebuilt
-                    ' from the new content afterwards. The text must be a well-formed XML
-                    ' fragment, otherwise the assignment throws.
+                    ' from the new content afterwards.
                     tvMenu.SelectedNode.Nodes.Clear()
                     xmlel.InnerXml = tbInnerXml.Text
                     AddChildNodes(tvMenu.SelectedNode)

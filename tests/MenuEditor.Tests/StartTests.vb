@@ -77,6 +77,10 @@ Public Class StartTests
             f.btnSaveInnerXml.PerformClick()
             Assert.Equal({"X1"}, (From n As TreeNode In subMenu.Nodes Select n.Text).ToArray())
             Assert.NotNull(Saved(f).SelectSingleNode("//menu[@id='SubB']/element[@id='X1']"))
+            f.tbInnerXml.Text = "<element id=""X2"">"
+            f.btnSaveInnerXml.PerformClick()
+            Assert.Equal({"X1"}, (From n As TreeNode In subMenu.Nodes Select n.Text).ToArray())
+            Assert.NotNull(Saved(f).SelectSingleNode("//menu[@id='SubB']/element[@id='X1']"))
             SelectNode(f, "El_C")
             f.DeleteToolStripMenuItem.PerformClick()
             Assert.Contains("Action: Remove", f.rtbXMLLoaderLog.Text)
