@@ -48,7 +48,7 @@ Partial Public Class MenuEditorForm
         ClearM1()
         ClearM2()
         ClearM3()
-        LoadMenu(tbFilePath.Text)
+        Dim bLoaded As Boolean = LoadMenu(tbFilePath.Text)
 
         rtbXMLLoaderLog.Text = "Load File: " & tbFilePath.Text & vbNewLine
         AddHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
@@ -57,8 +57,8 @@ Partial Public Class MenuEditorForm
 
         tabViever.Visible = True
         tabViever.Enabled = False
-        SaveToolStripMenuItem.Enabled = True
-        SaveToToolStripMenuItem.Enabled = True
+        SaveToolStripMenuItem.Enabled = bLoaded
+        SaveToToolStripMenuItem.Enabled = bLoaded
         btnSaveInnerXml.Enabled = True
         tbInnerXml.Enabled = True
 
@@ -82,12 +82,14 @@ Partial Public Class MenuEditorForm
         End If
     End Sub
 
-    Private Sub LoadMenu(ByVal sFilePath As String)
+    Private Function LoadMenu(ByVal sFilePath As String) As Boolean
         Try
             xmld.Load(sFilePath)
         Catch ex As Exception
             MsgBox(sFilePath & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "Error load XML <CHECK it will open in IE browser or fix it>")
-            Exit Sub
+            ' The failed load has emptied the document, so nothing of the tree is kept.
+            tvMenu.Nodes.Clear()
+            Return False
         End Try
         tvMenu.Nodes.Clear()
         tvMenu.Enabled = False
@@ -119,7 +121,8 @@ Partial Public Class MenuEditorForm
         End If
         tvMenu.Enabled = True
         tvMenu.Focus()
-    End Sub
+        Return True
+    End Function
 
     Private Sub AddChildNodes(ByVal parentNode As TreeNode)
         Dim parentXNode As XmlNode = parentNode.Tag

@@ -46,6 +46,10 @@ Public Class StartTests
             Assert.Equal(other, f.tbFilePath.Text)
             Assert.Equal("Other", f.tvMenu.Nodes(0).Text)
             Assert.Contains("Load File: " & other, f.rtbXMLLoaderLog.Text)
+            Answer = ChooseFile(WriteMenu("<mml><menu id=""Broken"">"))
+            f.OpenToolStripMenuItem.PerformClick()
+            Assert.Empty(f.tvMenu.Nodes)
+            Assert.False(f.SaveToolStripMenuItem.Enabled)
         Finally
             f.Dispose()
         End Try
