@@ -579,6 +579,7 @@ Partial Public Class MenuEditorForm
             btnMenu1_GoToElement.Enabled = False
             btnMN1_Sel_Browse.Enabled = False
             btnMN1_UnSel_Browse.Enabled = False
+            btnMN1_Shortcut_Browse.Enabled = False
             ' Refresh all names
             tbMN1_LbName_Text.Tag = Nothing
             tbMN1_LbName_Text.Text = Nothing

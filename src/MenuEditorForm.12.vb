@@ -37,7 +37,7 @@ Partial Public Class MenuEditorForm
                             ' In the desktopfs layout the button keeps no image; the file is
                             ' opened only so that a missing or unreadable file still turns the
                             ' button red.
-                            Dim img As Image = Image.FromFile(mbutton.AccessibleDescription)
+                            Image.FromFile(mbutton.AccessibleDescription).Dispose()
                             If bc = Color.Red Then mbutton.BackColor = Nothing Else mbutton.BackColor = bc
                         Catch ex As Exception
                             mbutton.BackColor = Color.Red
@@ -75,7 +75,7 @@ Partial Public Class MenuEditorForm
                     Else
                         Try
                             Dim bc As Color = mbutton.BackColor
-                            Dim img As Image = Image.FromFile(mbutton.AccessibleName)
+                            Image.FromFile(mbutton.AccessibleName).Dispose()
                             If bc = Color.Red Then mbutton.BackColor = Nothing Else mbutton.BackColor = bc
                         Catch ex As Exception
                             mbutton.BackColor = Color.Red
@@ -214,7 +214,7 @@ Partial Public Class MenuEditorForm
     End Sub
 
     Private Sub btnBackToParent_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBackToParent.Click
-        If Not IsNothing(Me.tvMenu.SelectedNode.Parent) Then
+        If Not IsNothing(Me.tvMenu.SelectedNode) AndAlso Not IsNothing(Me.tvMenu.SelectedNode.Parent) Then
             Me.tvMenu.SelectedNode = Me.tvMenu.SelectedNode.Parent
         End If
     End Sub

@@ -279,7 +279,8 @@ Partial Public Class MenuEditorForm
                 Dim res As XmlElement = xmld.CreateElement("highlight")
                 ' The Integer is stored as its decimal string, so position 3 becomes "3".
                 res.InnerXml = nPos
-                node.InsertBefore(res, node.FirstChild)
+                ' After the accelerator when there is one; InsertAfter with Nothing puts it first.
+                node.InsertAfter(res, node.Item("accelerator"))
                 btnDEL_M1_HIGHL.Tag = res
                 btnDEL_M1_HIGHL.Enabled = True
                 btnADD_M1_HIGHL.Enabled = False

@@ -518,7 +518,7 @@ Partial Public Class MenuEditorForm
                                             If Not slayout_.ToLower.Equals(STR_MENU_ATTR_LAYOUT_DESKTOPFS) Then
                                                 bttn_.Image = Image.FromFile(sLoadFile_)
                                             Else
-                                                Dim image_ As Image = Image.FromFile(sLoadFile_)
+                                                Image.FromFile(sLoadFile_).Dispose()
                                             End If
                                         Catch ex As Exception
                                             bttn_.BackColor = Color.Red ' Do not delete!

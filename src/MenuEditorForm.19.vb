@@ -471,8 +471,7 @@ Partial Public Class MenuEditorForm
             If Not IsNothing(oSender.Tag) Then
                 Dim xmlItem As XmlNode = oSender.Tag
                 ' This check is exact and case-sensitive, while the duplicate check below ignores
-                ' case. A change in letter case alone therefore matches the item's own id and is
-                ' rejected as a duplicate.
+                ' case and skips the item itself, so a change in letter case alone is allowed.
                 If xmlItem.Attributes("id").Value.Equals(oSender.Text) Then Exit Sub
                 Dim xmlItemParent As XmlNode = xmlItem.ParentNode
                 If Not IsNothing(xmlItemParent) Then
@@ -502,7 +501,7 @@ Partial Public Class MenuEditorForm
                     For Each xmlAnc As XmlNode In xmlItemParent.ChildNodes
                         If xmlAnc.Name.ToLower.Equals("element") OrElse _
                             xmlAnc.Name.ToLower.Equals("menu") Then
-                            If xmlAnc.Attributes("id").Value.ToLower.Equals(sText.ToLower) Then
+                            If xmlAnc IsNot xmlItem AndAlso xmlAnc.Attributes("id").Value.ToLower.Equals(sText.ToLower) Then
                                 m_bFillManual = False
                                 oSender.Text = xmlItem.Attributes("id").Value
                                 m_bFillManual = True

@@ -372,7 +372,8 @@ Partial Public Class MenuEditorForm
             Dim bmp As New Bitmap(iWidth, e.Item.Bounds.Height)
             Dim gr As Graphics = Graphics.FromImage(bmp)
             gr.DrawImage(tvMenu.ImageList.Images(e.Item.ImageIndex), 0, 0)
-            gr.DrawString(e.Item.Text, tvMenu.Font, New SolidBrush(Color.Black), tvMenu.Indent, 1)
+            gr.DrawString(e.Item.Text, tvMenu.Font, Brushes.Black, tvMenu.Indent, 1)
+            gr.Dispose()
             imageListDrag.Images.Add(bmp)
 
             DragHelper.ImageList_BeginDrag(imageListDrag.Handle, 0, -15, -25)

@@ -316,7 +316,9 @@ Partial Public Class MenuEditorForm
         flp.FilePath = AppPath
         ' The dialog reads its choices from Settings\accessoryhooks.txt next to the executable.
         flp.Init(Nothing)
-        If flp.ShowDialog() = DialogResult.OK Then
+        Dim dlgResult As DialogResult = flp.ShowDialog()
+        flp.Dispose()
+        If dlgResult = DialogResult.OK Then
             Dim el As String = flp.SelectedItem
             If Not IsNothing(el) AndAlso Not IsNothing(tvMenu.SelectedNode) AndAlso Not IsNothing(tvMenu.SelectedNode.Tag) Then
                 Dim top As XmlNode = CType(tvMenu.SelectedNode.Tag, System.Xml.XmlNode)

@@ -301,7 +301,7 @@ Partial Public Class MenuEditorForm
                                 If (slayout.Trim.ToLower.Equals(STR_MENU_ATTR_LAYOUT_DESKTOPFS)) Then
                                     Try
                                         btn_.BackColor = _bgcolor
-                                        Dim _img As Image = Image.FromFile(sfilename)
+                                        Image.FromFile(sfilename).Dispose()
                                     Catch ex As Exception
                                         btn_.BackColor = Color.Red
                                     End Try
@@ -446,7 +446,7 @@ Partial Public Class MenuEditorForm
                     ' Twelve counted elements fill the 3×4 grid, so adding is disabled at that
                     ' point. Counts 1 to 12 go to mb1 to mb12 in document order, skipping excluded
                     ' elements.
-                    If ncounter = 12 Then
+                    If ncounter >= 12 Then
                         Me.btnM1_Add.Enabled = False
                     Else
                         Me.btnM1_Add.Enabled = True
