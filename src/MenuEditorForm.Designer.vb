@@ -1,6 +1,8 @@
 Partial Class MenuEditorForm
     Inherits System.Windows.Forms.Form
 
+#Region " Windows Form Designer generated code "
+
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
@@ -1511,4 +1513,7 @@ Partial Class MenuEditorForm
     Friend WithEvents lnkCustMenu As System.Windows.Forms.LinkLabel
     Friend WithEvents ttImage As System.Windows.Forms.ToolTip
     Friend WithEvents tbMenu3_ElementId As System.Windows.Forms.ComboBox
+
+#End Region
+
 End Class

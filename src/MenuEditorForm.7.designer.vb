@@ -1,4 +1,0 @@
-Partial Class MenuEditorForm
-    Inherits System.Windows.Forms.Form
-
-End Class
