@@ -507,15 +507,15 @@ Partial Public Class MenuEditorForm
 
   Private Sub btnADD_M1_IC_SEL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnADD_M1_IC_SEL.Click
     AddIcon("selected", btnDEL_M1_IC_SEL, btnADD_M1_IC_SEL, cbMN1_IcSelected_Internal, cmbMN1_IcSel_SourceId, tbMN1_IcSel_File, btnMN1_Sel_Browse, pbMenu1_FS)
-    If Not IsNothing(obj_) Then
-      Dim tmpbtn As Button = obj_
+    If Not IsNothing(selectedButton_) Then
+      Dim tmpbtn As Button = selectedButton_
       tmpbtn.AccessibleDescription = "initial error"
     End If
   End Sub
   Private Sub btnADD_M1_IC_UNSEL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnADD_M1_IC_UNSEL.Click
     AddIcon("unselected", btnDEL_M1_IC_UNSEL, btnADD_M1_IC_UNSEL, cbMN1_IcUnSelected_Internal, cmbMN1_IcUnSel_SourceId, tbMN1_IcUnSel_File, btnMN1_UnSel_Browse, pbMenu1_FUS)
-    If Not IsNothing(obj_) Then
-      Dim tmpbtn As Button = obj_
+    If Not IsNothing(selectedButton_) Then
+      Dim tmpbtn As Button = selectedButton_
       tmpbtn.AccessibleName = "initial error"
       tmpbtn.BackColor = Color.Red
     End If

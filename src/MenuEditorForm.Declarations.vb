@@ -52,12 +52,6 @@ Partial Public Class MenuEditorForm
 
     Private nbtnCounter_ As Integer = 0
 
-    Private str_ As New ArrayList
-
-    ' Object Variable
-
-    ' Structure variable 
-
 #End Region
 
     Public Sub New()

@@ -10,8 +10,8 @@ Partial Public Class MenuEditorForm
     Inherits System.Windows.Forms.Form
 
     Private Sub btM1_Down_Click(sender As Object, e As EventArgs) Handles btM1_Down.Click
-        If Not IsNothing(obj_) Then
-            Dim btn_set As Button = obj_
+        If Not IsNothing(selectedButton_) Then
+            Dim btn_set As Button = selectedButton_
             If Not IsNothing(btn_set.Tag) Then
                 Dim xml_setEl As XmlNode = btn_set.Tag
                 Dim xmlParent As XmlNode = xml_setEl.ParentNode
@@ -50,7 +50,7 @@ Partial Public Class MenuEditorForm
                             End If
                             ' This keeps the button that was chosen before the redraw, so the same
                             ' button is used for focus or redraw afterwards.
-                            Dim obj_t_ As Object = obj_
+                            Dim obj_t_ As Object = selectedButton_
                             ' The document change handlers are detached while the element is
                             ' removed and reinserted, and the tree is then adjusted by
                             ' hand below. Every path that detaches them must reattach them.
@@ -153,43 +153,43 @@ Partial Public Class MenuEditorForm
 
 #Region "menu Add/Delete"
     Private Sub btnM1_SetDefault_Click(sender As Object, e As EventArgs) Handles btnM1_SetDefault.Click
-        If Not IsNothing(obj_) Then
+        If Not IsNothing(selectedButton_) Then
             If Not IsNothing(tabViever.SelectedTab.Tag) Then
                 ' Buttons mb1 to mb12 map to zero-based grid positions 0 to 11.
-                If obj_ Is mb1 Then
+                If selectedButton_ Is mb1 Then
                     SetDefaultPosXml(0)
                 End If
-                If obj_ Is mb2 Then
+                If selectedButton_ Is mb2 Then
                     SetDefaultPosXml(1)
                 End If
-                If obj_ Is mb3 Then
+                If selectedButton_ Is mb3 Then
                     SetDefaultPosXml(2)
                 End If
-                If obj_ Is mb4 Then
+                If selectedButton_ Is mb4 Then
                     SetDefaultPosXml(3)
                 End If
-                If obj_ Is mb5 Then
+                If selectedButton_ Is mb5 Then
                     SetDefaultPosXml(4)
                 End If
-                If obj_ Is mb6 Then
+                If selectedButton_ Is mb6 Then
                     SetDefaultPosXml(5)
                 End If
-                If obj_ Is mb7 Then
+                If selectedButton_ Is mb7 Then
                     SetDefaultPosXml(6)
                 End If
-                If obj_ Is mb8 Then
+                If selectedButton_ Is mb8 Then
                     SetDefaultPosXml(7)
                 End If
-                If obj_ Is mb9 Then
+                If selectedButton_ Is mb9 Then
                     SetDefaultPosXml(8)
                 End If
-                If obj_ Is mb10 Then
+                If selectedButton_ Is mb10 Then
                     SetDefaultPosXml(9)
                 End If
-                If obj_ Is mb11 Then
+                If selectedButton_ Is mb11 Then
                     SetDefaultPosXml(10)
                 End If
-                If obj_ Is mb12 Then
+                If selectedButton_ Is mb12 Then
                     SetDefaultPosXml(11)
                 End If
             End If
@@ -198,10 +198,10 @@ Partial Public Class MenuEditorForm
 
     Private Sub btnM1_Insert_Click(sender As Object, e As EventArgs) Handles btnM1_Insert.Click
         If Not IsNothing(tabViever.SelectedTab.Tag) Then
-            If Not IsNothing(obj_) Then
-                Dim btn_set As Button = obj_
+            If Not IsNothing(selectedButton_) Then
+                Dim btn_set As Button = selectedButton_
                 If Not IsNothing(btn_set.Tag) Then
-                    Dim sav_ As Object = obj_
+                    Dim sav_ As Object = selectedButton_
                     Dim xmlins As XmlNode
                     Dim xml_setEl As XmlNode = btn_set.Tag
                     Dim xmlParent As XmlNode = xml_setEl.ParentNode

@@ -37,21 +37,21 @@ Partial Public Class MenuEditorForm
         btnDEL_M1_LAB_NAME.Enabled = False
         btnDEL_M1_LINK.Enabled = False
 
-        If Not IsNothing(obj_) Then
-            If obj_ Is sender Then
-                If Not IsNothing(td_) Then
+        If Not IsNothing(selectedButton_) Then
+            If selectedButton_ Is sender Then
+                If Not IsNothing(lastClickTime_) Then
                     Dim m_newt As DateTime = DateTime.Now
                     Dim m_NewTime As Long
                     Dim m_OldTime As Long
                     m_NewTime = m_newt.Ticks
-                    m_OldTime = td_.Ticks
+                    m_OldTime = lastClickTime_.Ticks
                     ' check time table
                     ' double click
                     If CType((m_NewTime - m_OldTime), Long) < 5000000 Then 'Formated to smal time...
                         Dim bTmp As Boolean
                         bTmp = GotoNext(sender)
-                        td_ = DateTime.Now
-                        obj_ = sender
+                        lastClickTime_ = DateTime.Now
+                        selectedButton_ = sender
                         ' Only a successful GotoNext skips reloading the panel. If it returns
                         ' False, the click falls through and loads the entry as a normal single
                         ' click.
@@ -64,8 +64,9 @@ Partial Public Class MenuEditorForm
             End If
         End If
 
-        ' obj_ must be set before the Up/Down checks below, because they compare against it.
-        obj_ = sender
+        ' selectedButton_ must be set before the Up/Down checks below, because they compare
+        ' against it.
+        selectedButton_ = sender
         ' this is button
         lb_btn = sender
 
@@ -119,13 +120,13 @@ Partial Public Class MenuEditorForm
             btnM1_Insert.Enabled = True
             btnM1_Del.Enabled = True
             'set UP Button
-            If obj_ Is mb1 Then
+            If selectedButton_ Is mb1 Then
                 btM1_UP.Enabled = False
             Else
                 btM1_UP.Enabled = True
             End If
             'set down button
-            If obj_ Is mb12 Then
+            If selectedButton_ Is mb12 Then
                 btM1_Down.Enabled = False
             Else
                 btM1_Down.Enabled = True
@@ -141,42 +142,42 @@ Partial Public Class MenuEditorForm
             ' with nbtnCounter_ = 3 and mb3 selected, Down is disabled. The same holds for each
             ' count up to 12.
             If nbtnCounter_ = 1 Then
-                If obj_ Is mb1 Then btM1_Down.Enabled = False
+                If selectedButton_ Is mb1 Then btM1_Down.Enabled = False
             End If
             If nbtnCounter_ = 2 Then
-                If obj_ Is mb2 Then btM1_Down.Enabled = False
+                If selectedButton_ Is mb2 Then btM1_Down.Enabled = False
             End If
             If nbtnCounter_ = 3 Then
-                If obj_ Is mb3 Then btM1_Down.Enabled = False
+                If selectedButton_ Is mb3 Then btM1_Down.Enabled = False
             End If
             If nbtnCounter_ = 4 Then
-                If obj_ Is mb4 Then btM1_Down.Enabled = False
+                If selectedButton_ Is mb4 Then btM1_Down.Enabled = False
             End If
             If nbtnCounter_ = 5 Then
-                If obj_ Is mb5 Then btM1_Down.Enabled = False
+                If selectedButton_ Is mb5 Then btM1_Down.Enabled = False
             End If
             If nbtnCounter_ = 6 Then
-                If obj_ Is mb6 Then btM1_Down.Enabled = False
+                If selectedButton_ Is mb6 Then btM1_Down.Enabled = False
             End If
             If nbtnCounter_ = 7 Then
-                If obj_ Is mb7 Then btM1_Down.Enabled = False
+                If selectedButton_ Is mb7 Then btM1_Down.Enabled = False
             End If
             If nbtnCounter_ = 8 Then
-                If obj_ Is mb8 Then btM1_Down.Enabled = False
+                If selectedButton_ Is mb8 Then btM1_Down.Enabled = False
             End If
             If nbtnCounter_ = 9 Then
-                If obj_ Is mb9 Then btM1_Down.Enabled = False
+                If selectedButton_ Is mb9 Then btM1_Down.Enabled = False
             End If
             If nbtnCounter_ = 10 Then
-                If obj_ Is mb10 Then btM1_Down.Enabled = False
+                If selectedButton_ Is mb10 Then btM1_Down.Enabled = False
             End If
             If nbtnCounter_ = 11 Then
-                If obj_ Is mb11 Then btM1_Down.Enabled = False
+                If selectedButton_ Is mb11 Then btM1_Down.Enabled = False
             End If
             If nbtnCounter_ = 12 Then
                 ' At a count of 12 all slots are used, so Insert is turned off as well.
                 btnM1_Insert.Enabled = False
-                If obj_ Is mb12 Then btM1_Down.Enabled = False
+                If selectedButton_ Is mb12 Then btM1_Down.Enabled = False
             End If
             ' UPDATE new param
             btnMenu1_GoToElement.Tag = lb_btn.Tag
@@ -645,7 +646,7 @@ Partial Public Class MenuEditorForm
 
         ' This timestamp is what the next click on the same button is measured against for the
         ' half-second double-click check.
-        td_ = DateTime.Now
+        lastClickTime_ = DateTime.Now
         ' enable fill manual
         m_bFillManual = m_bfill
     End Sub

@@ -16,7 +16,7 @@ Partial Public Class MenuEditorForm
     ''' field controls and disabling the editing controls.
     ''' </summary>
     Private Sub ClearM1()
-        obj_ = Nothing
+        selectedButton_ = Nothing
         Me.nbtnCounter_ = 0
         ' m_bFillManual is held False while the controls are reset, and the caller's value is
         ' restored at the end.

@@ -128,12 +128,12 @@ Partial Public Class MenuEditorForm
                            tbMN1_IcSel_File, _
                            btnMN1_Sel_Browse, _
                            pbMenu1_FS)
-        ' ChangeIconInternal has just emptied the source. The linked menu button obj_
+        ' ChangeIconInternal has just emptied the source. The linked menu button selectedButton_
         ' therefore gets the same "initial error" AccessibleDescription that mode 1 of
         ' SetIconSourceId and SetIconFile sets for a blank value.
         If m_bFillManual Then
-            If Not (IsNothing(obj_)) Then
-                Dim bttn_ As Button = obj_
+            If Not (IsNothing(selectedButton_)) Then
+                Dim bttn_ As Button = selectedButton_
                 bttn_.AccessibleDescription = "initial error"
             End If
         End If
@@ -149,8 +149,8 @@ Partial Public Class MenuEditorForm
         ' This is the unselected counterpart and uses the mode 0 markers: AccessibleName "initial
         ' error", no image and a red background.
         If m_bFillManual Then
-            If Not (IsNothing(obj_)) Then
-                Dim bttn_ As Button = obj_
+            If Not (IsNothing(selectedButton_)) Then
+                Dim bttn_ As Button = selectedButton_
                 bttn_.AccessibleName = "initial error"
                 bttn_.Image = Nothing
                 bttn_.BackColor = Color.Red
@@ -274,8 +274,8 @@ Partial Public Class MenuEditorForm
 #Region "Icon Source Id. Change Icon."
     ''' <summary>
     ''' Writes the combo text into the id node held in its Tag and colours the preview.
-    ''' nAdditionalM1 picks extra marking of the current menu button obj_: -1 none, 0 BackColor
-    ''' and AccessibleName, 1 AccessibleDescription.
+    ''' nAdditionalM1 picks extra marking of the current menu button selectedButton_: -1 none,
+    ''' 0 BackColor and AccessibleName, 1 AccessibleDescription.
     ''' </summary>
     Private Sub SetIconSourceId(ByVal cbmSourceId As Object, _
                                 ByVal btnSHOW As Object, _
@@ -305,8 +305,8 @@ Partial Public Class MenuEditorForm
                     End If
 
                     If (nAdditionalM1 <> -1) Then
-                        If Not (IsNothing(obj_)) Then
-                            Dim bttn_ As Button = obj_
+                        If Not (IsNothing(selectedButton_)) Then
+                            Dim bttn_ As Button = selectedButton_
                             Dim xmlnode_ As XmlNode = bttn_.Tag
                             If Not (IsNothing(xmlnode_)) Then
                                 If Not (IsNothing(xmlnodeSourceId.InnerXml)) AndAlso (xmlnodeSourceId.InnerXml.Trim.Length > 0) Then
@@ -497,8 +497,8 @@ Partial Public Class MenuEditorForm
                     End If
 
                     If (nAdditionalM1 <> -1) Then
-                        If Not (IsNothing(obj_)) Then
-                            Dim bttn_ As Button = obj_
+                        If Not (IsNothing(selectedButton_)) Then
+                            Dim bttn_ As Button = selectedButton_
                             Dim xmlnode_ As XmlNode = bttn_.Tag
                             If Not (IsNothing(xmlnode_)) Then
                                 If Not (IsNothing(xmlnodeFile.InnerXml)) AndAlso (xmlnodeFile.InnerXml.Trim.Length > 0) Then

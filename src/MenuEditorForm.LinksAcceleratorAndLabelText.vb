@@ -38,10 +38,10 @@ Partial Public Class MenuEditorForm
     Private Sub btnDEL_M1_IC_SEL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDEL_M1_IC_SEL.Click
         DeleteIcon(btnDEL_M1_IC_SEL, btnADD_M1_IC_SEL, cbMN1_IcSelected_Internal, cmbMN1_IcSel_SourceId, tbMN1_IcSel_File, btnMN1_Sel_Browse, pbMenu1_FS)
 
-        ' When obj_ is set it must hold a Button; any other type makes CType throw
+        ' When selectedButton_ is set it must hold a Button; any other type makes CType throw
         ' InvalidCastException.
-        If Not IsNothing(obj_) Then
-            Dim nbtn As Button = CType(obj_, Button)
+        If Not IsNothing(selectedButton_) Then
+            Dim nbtn As Button = CType(selectedButton_, Button)
             nbtn.AccessibleDescription = Nothing
         End If
     End Sub
@@ -49,8 +49,8 @@ Partial Public Class MenuEditorForm
     Private Sub btnDEL_M1_IC_UNSEL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDEL_M1_IC_UNSEL.Click
         DeleteIcon(btnDEL_M1_IC_UNSEL, btnADD_M1_IC_UNSEL, cbMN1_IcUnSelected_Internal, cmbMN1_IcUnSel_SourceId, tbMN1_IcUnSel_File, btnMN1_UnSel_Browse, pbMenu1_FUS)
 
-        If Not IsNothing(obj_) Then
-            Dim nbtn As Button = CType(obj_, Button)
+        If Not IsNothing(selectedButton_) Then
+            Dim nbtn As Button = CType(selectedButton_, Button)
             nbtn.AccessibleName = Nothing
             ' Only a red background is reset to dark gray; other colours are left as they are.
             If (nbtn.BackColor = Color.Red) Then

@@ -277,10 +277,10 @@ Partial Public Class MenuEditorForm
 
         If Not IsNothing(tvMenu.SelectedNode) AndAlso _
            Not IsNothing(tvMenu.SelectedNode.Tag) AndAlso _
-           Not IsNothing(obj_) Then
+           Not IsNothing(selectedButton_) Then
 
             Dim btn As System.Windows.Forms.Button
-            btn = CType(obj_, System.Windows.Forms.Button)
+            btn = CType(selectedButton_, System.Windows.Forms.Button)
 
             If Not IsNothing(btn.Tag) Then
                 Dim nd As System.Xml.XmlNode
@@ -328,7 +328,7 @@ Partial Public Class MenuEditorForm
                                 If Not bRemove Then
                                     tvd.Remove()
                                     ndPrnt.RemoveChild(nd)
-                                    obj_old_ = obj_
+                                    buttonBeforeDelete_ = selectedButton_
 
                                     FillMenu3x4Data(tvMenu.SelectedNode)
                                     ReloadInnerXml()
@@ -351,9 +351,9 @@ Partial Public Class MenuEditorForm
     ''' moved into the freed slot.
     ''' </summary>
     Private Sub SetM1FocusAfterDel()
-        If Not IsNothing(obj_old_) Then
+        If Not IsNothing(buttonBeforeDelete_) Then
             Dim oldbtn As System.Windows.Forms.Button
-            oldbtn = CType(obj_old_, System.Windows.Forms.Button)
+            oldbtn = CType(buttonBeforeDelete_, System.Windows.Forms.Button)
             If Not IsNothing(oldbtn.Tag) Then
                 mb_Click(oldbtn, Nothing)
             Else
@@ -487,9 +487,9 @@ Partial Public Class MenuEditorForm
     ''' tree.
     ''' </summary>
     Private Sub btM1_UP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btM1_UP.Click
-        If Not IsNothing(obj_) Then
+        If Not IsNothing(selectedButton_) Then
             Dim btn As System.Windows.Forms.Button
-            btn = DirectCast(obj_, System.Windows.Forms.Button)
+            btn = DirectCast(selectedButton_, System.Windows.Forms.Button)
             If Not IsNothing(btn.Tag) Then
                 Dim nd As System.Xml.XmlNode
                 nd = DirectCast(btn.Tag, System.Xml.XmlNode)
@@ -540,7 +540,7 @@ Partial Public Class MenuEditorForm
                             ' This keeps the selected button before FillMenu3x4Data refills the
                             ' grid, so focus can be placed relative to it afterwards.
                             Dim objt As Object
-                            objt = obj_
+                            objt = selectedButton_
 
                             ' The xmld node events are detached for the whole remove and
                             ' insert sequence, so their handlers do not see the in-between states.

@@ -2,8 +2,6 @@ Imports System.Xml
 Partial Public Class MenuEditorForm
     Inherits System.Windows.Forms.Form
 
-    'last clicked button
-
     ''' <summary>
     ''' AccessibleDescription holds an image file path shown while hovering. An empty description
     ''' clears the image. A menu node without the layout attribute fails in the outer Try and leaves
@@ -86,10 +84,10 @@ Partial Public Class MenuEditorForm
                 End Try
             End If
         Else
-            ' obj_ is the last clicked button; only it keeps the DarkGray highlight after the
-            ' mouse leaves.
-            If Not IsNothing(obj_) Then
-                If mbutton Is obj_ Then
+            ' selectedButton_ is the last clicked button; only it keeps the DarkGray highlight after
+            ' the mouse leaves.
+            If Not IsNothing(selectedButton_) Then
+                If mbutton Is selectedButton_ Then
                     mbutton.BackColor = Color.DarkGray
                 Else
                     mbutton.BackColor = Nothing

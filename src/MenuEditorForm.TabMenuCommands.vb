@@ -4,11 +4,11 @@ Partial Public Class MenuEditorForm
 
     Private Sub btnM1_DelChilds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnM1_DelChilds.Click
 
-        If Not IsNothing(obj_) Then
+        If Not IsNothing(selectedButton_) Then
 
-            ' This handler reads its target from obj_, which must hold a Button whose Tag is an
-            ' XmlNode, not from the sender.
-            Dim BTN_ As Button = CType(obj_, Button)
+            ' This handler reads its target from selectedButton_, which must hold a Button whose Tag
+            ' is an XmlNode, not from the sender.
+            Dim BTN_ As Button = CType(selectedButton_, Button)
 
             If Not IsNothing(BTN_.Tag) Then
 
@@ -144,7 +144,7 @@ Partial Public Class MenuEditorForm
 
             If Not IsNothing(TPG.Tag) Then
 
-                Dim Obj_Copy As Object = obj_
+                Dim Obj_Copy As Object = selectedButton_
                 Dim xmln As XmlNode, _
                     xmls As XmlNode = CType(TPG.Tag, XmlNode)
 
@@ -653,7 +653,7 @@ Partial Public Class MenuEditorForm
             Dim LVI As ListViewItem = lvItems.SelectedItems(0)
             If Not IsNothing(LVI.Tag) Then
 
-                Dim Obj_Copy As Object = obj_
+                Dim Obj_Copy As Object = selectedButton_
 
                 Dim xmln As XmlNode, _
                     xmlx As XmlNode = CType(LVI.Tag, XmlNode)

@@ -29,22 +29,19 @@ Partial Public Class MenuEditorForm
     ''' </summary>
     Private slayout_ As String
     ''' <summary>
-    ''' Typed as Object, so comparing with Is tests reference identity. The = operator, where late
-    ''' binding is allowed, compares values by their runtime type, so the two can give different
-    ''' answers for boxed values.
+    ''' The grid button (mb1..mb12) clicked last, or Nothing when the grid was cleared.
     ''' </summary>
-    Private obj_ As Object
+    Private selectedButton_ As Object
     ''' <summary>
-    ''' DateTime is a value type, so this field is never Nothing. It starts as DateTime.MinValue,
-    ''' and in VB assigning Nothing to it, or comparing it with Nothing, means MinValue. Code that
-    ''' checks whether it is "unset" therefore has to compare against MinValue.
+    ''' When a grid button was last clicked; a second click on the same button within half a
+    ''' second goes into its submenu.
     ''' </summary>
-    Private td_ As DateTime
+    Private lastClickTime_ As DateTime
     ''' <summary>
-    ''' Same typing rules as obj_: Is compares references, = compares runtime values. Keeping the
-    ''' two fields in step is up to the code that assigns them.
+    ''' The selected grid button when its element was deleted; SetM1FocusAfterDel selects again
+    ''' from it.
     ''' </summary>
-    Private obj_old_ As Object
+    Private buttonBeforeDelete_ As Object
 
     ''' <summary>
     ''' Binds directly to the ANSI entry point of the Win32 SendMessage function, not the
