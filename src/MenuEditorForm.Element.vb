@@ -12,7 +12,7 @@ Partial Public Class MenuEditorForm
 	Private Sub FillElementData(ByVal Node As TreeNode)
 		' Filling sets the Internal check boxes, whose handlers write to the XML while
 		' m_bFillManual is True, so it is cleared here and restored at the end.
-		Dim m_bfill As Boolean = m_bFillManual
+		Dim bOldFillValue As Boolean = m_bFillManual
 		m_bFillManual = False
 		Dim _node As XmlNode = Node.Tag
 		tabViever.TabPages.Item(0).Tag = _node
@@ -492,7 +492,7 @@ Partial Public Class MenuEditorForm
 				End If
 			End If
 		End If
-		m_bFillManual = m_bfill
+		m_bFillManual = bOldFillValue
 	End Sub
 #End Region
 

@@ -15,13 +15,13 @@ Partial Public Class MenuEditorForm
         ' lb_Color is never assigned, so it holds the default Color value. Assigning it below
         ' resets a BackColor to the inherited colour rather than to a fixed one.
         Dim lb_Color As Color
-        Dim m_bfill As Boolean
+        Dim bOldFillValue As Boolean
         Dim lb_btn As Button
 
         ' Save the manual-fill flag and clear it while the controls are rewritten. Both exits
         ' restore it: the early return after GotoNext and the end of the sub. Any new exit must
         ' restore it too.
-        m_bfill = m_bFillManual
+        bOldFillValue = m_bFillManual
         ' disable fill manual
         m_bFillManual = False
 
@@ -40,23 +40,17 @@ Partial Public Class MenuEditorForm
         If Not IsNothing(selectedButton_) Then
             If selectedButton_ Is sender Then
                 If Not IsNothing(lastClickTime_) Then
-                    Dim m_newt As DateTime = DateTime.Now
-                    Dim m_NewTime As Long
-                    Dim m_OldTime As Long
-                    m_NewTime = m_newt.Ticks
-                    m_OldTime = lastClickTime_.Ticks
-                    ' check time table
-                    ' double click
-                    If CType((m_NewTime - m_OldTime), Long) < 5000000 Then 'Formated to smal time...
-                        Dim bTmp As Boolean
-                        bTmp = GotoNext(sender)
+                    ' double click: the same button again within half a second
+                    If DateTime.Now.Ticks - lastClickTime_.Ticks < 5000000 Then
+                        Dim bEntered As Boolean
+                        bEntered = GotoNext(sender)
                         lastClickTime_ = DateTime.Now
                         selectedButton_ = sender
                         ' Only a successful GotoNext skips reloading the panel. If it returns
                         ' False, the click falls through and loads the entry as a normal single
                         ' click.
-                        If bTmp = True Then 'go next 
-                            m_bFillManual = m_bfill
+                        If bEntered Then
+                            m_bFillManual = bOldFillValue
                             Exit Sub
                         End If
                     End If
@@ -648,7 +642,7 @@ Partial Public Class MenuEditorForm
         ' half-second double-click check.
         lastClickTime_ = DateTime.Now
         ' enable fill manual
-        m_bFillManual = m_bfill
+        m_bFillManual = bOldFillValue
     End Sub
 
 #End Region

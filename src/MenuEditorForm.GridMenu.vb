@@ -20,7 +20,7 @@ Partial Public Class MenuEditorForm
         Me.nbtnCounter_ = 0
         ' m_bFillManual is held False while the controls are reset, and the caller's value is
         ' restored at the end.
-        Dim oldFillManual As Boolean = m_bFillManual
+        Dim bOldFillValue As Boolean = m_bFillManual
 
         m_bFillManual = False
         Me.btnM1_DelChilds.Enabled = False
@@ -223,7 +223,7 @@ Partial Public Class MenuEditorForm
 
         Me.tbMenu1_ID.Text = Nothing
         Me.btnM1_DelCurMenu.Enabled = False
-        Me.m_bFillManual = oldFillManual
+        Me.m_bFillManual = bOldFillValue
 
     End Sub
 
@@ -606,7 +606,7 @@ Partial Public Class MenuEditorForm
     ''' </summary>
     Private Sub ClearEl()
 
-        Dim oldFillManual As Boolean = m_bFillManual
+        Dim bOldFillValue As Boolean = m_bFillManual
 
         m_bFillManual = False
         Me.btnEl_UP.Enabled = False
@@ -767,7 +767,7 @@ Partial Public Class MenuEditorForm
         Me.pbShortcut.Image = Nothing
         Me.pbSelected.Image = Nothing
         Me.pbUnSelected.Image = Nothing
-        Me.m_bFillManual = oldFillManual
+        Me.m_bFillManual = bOldFillValue
     End Sub
 
 #End Region

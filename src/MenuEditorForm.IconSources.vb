@@ -29,7 +29,7 @@ Partial Public Class MenuEditorForm
             ' Saves the flag and turns it off, so change events raised by clearing the
             ' controls below are ignored by handlers that check it. The saved value is always
             ' True here, because this block only runs while the flag is set.
-            Dim m_bFillManual_ = m_bFillManual
+            Dim bOldFillValue = m_bFillManual
             m_bFillManual = False
 
             Dim xmlnodeIcon As XmlNode = chb.Tag
@@ -60,7 +60,7 @@ Partial Public Class MenuEditorForm
 
             End If
             ReloadInnerXml()
-            m_bFillManual = m_bFillManual_
+            m_bFillManual = bOldFillValue
         End If
 
     End Sub

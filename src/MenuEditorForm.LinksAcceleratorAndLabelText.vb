@@ -185,7 +185,7 @@ Partial Public Class MenuEditorForm
             Next
             Dim bAdd As Boolean = True
             If (res = True) Then
-                Select Case MsgBox(("Current Element Contain SubMenu" + "" + vbCrLf + "" + "Do you realy whant add Link?"), CType((MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation), MsgBoxStyle), "MenuEditor")
+                Select Case MsgBox("Current Element Contain SubMenu" + vbCrLf + "Do you realy whant add Link?", MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation, "MenuEditor")
                     Case MsgBoxResult.Yes
                         bAdd = True
                     Case Else
@@ -389,7 +389,7 @@ Partial Public Class MenuEditorForm
         ' for that time makes setLabelTextId and setLabelText return without touching the XML. The
         ' saved value is restored afterwards.
         If m_bFillManual = True Then
-            Dim newm_bFillManual As Boolean = m_bFillManual
+            Dim bOldFillValue As Boolean = m_bFillManual
             m_bFillManual = False
             If Not IsNothing(nChBox.Tag) Then
                 Dim nnode As XmlNode = CType(nChBox.Tag, XmlNode)
@@ -422,7 +422,7 @@ Partial Public Class MenuEditorForm
                 End If
                 ReloadInnerXml()
             End If
-            m_bFillManual = newm_bFillManual
+            m_bFillManual = bOldFillValue
         End If
     End Sub
 

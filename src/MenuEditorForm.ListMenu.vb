@@ -205,7 +205,7 @@ Partial Public Class MenuEditorForm
 
         ' The flag is saved and cleared again because ClearM3 restored it on return. It stays off
         ' for the whole fill and is put back at the end.
-        Dim bFill As Boolean = m_bFillManual
+        Dim bOldFillValue As Boolean = m_bFillManual
         m_bFillManual = False
 
 
@@ -680,7 +680,7 @@ Partial Public Class MenuEditorForm
 
         lvItems.Focus()
         ' The fill flag gets back the value it had when this handler started.
-        m_bFillManual = bFill
+        m_bFillManual = bOldFillValue
     End Sub
 
 #End Region
