@@ -50,7 +50,7 @@ Partial Public Class MenuEditorForm
                             End If
                             ' This keeps the button that was chosen before the redraw, so the same
                             ' button is used for focus or redraw afterwards.
-                            Dim obj_t_ As Object = selectedButton_
+                            Dim savedButton As Object = selectedButton_
                             ' The document change handlers are detached while the element is
                             ' removed and reinserted, and the tree is then adjusted by
                             ' hand below. Every path that detaches them must reattach them.
@@ -94,7 +94,7 @@ Partial Public Class MenuEditorForm
                             ' hook item, the grid cannot show the moved item. So the saved button
                             ' is redrawn instead of receiving focus.
                             If Not badd_ Then
-                                SetM1FocusAfterMove(obj_t_, False)
+                                SetM1FocusAfterMove(savedButton, False)
                             Else
                                 MsgBox("Menu do not display tag in 2 cases:" + vbCrLf +
                                        "1) if tag contain attribute: replace='next'" + vbCrLf +
@@ -103,7 +103,7 @@ Partial Public Class MenuEditorForm
                                        "You will see moving in Tree View on the left pannel",
                                        MsgBoxStyle.Information,
                                        "MenuEditor")
-                                mb_Click(obj_t_, Nothing)
+                                mb_Click(savedButton, Nothing)
                             End If
                         End If
                     End If
@@ -201,7 +201,7 @@ Partial Public Class MenuEditorForm
             If Not IsNothing(selectedButton_) Then
                 Dim btn_set As Button = selectedButton_
                 If Not IsNothing(btn_set.Tag) Then
-                    Dim sav_ As Object = selectedButton_
+                    Dim savedButton As Object = selectedButton_
                     Dim xmlins As XmlNode
                     Dim xml_setEl As XmlNode = btn_set.Tag
                     Dim xmlParent As XmlNode = xml_setEl.ParentNode
@@ -227,7 +227,7 @@ Partial Public Class MenuEditorForm
                             Exit For
                         End If
                     Next
-                    mb_Click(sav_, Nothing) ' MB redraw and restore previous
+                    mb_Click(savedButton, Nothing) ' MB redraw and restore previous
                     ReloadInnerXml()
                     MsgBox("Item Inserted." + vbCrLf + "Please change and fill needed attributes", MsgBoxStyle.Information)
                 End If

@@ -539,8 +539,8 @@ Partial Public Class MenuEditorForm
 
                             ' This keeps the selected button before FillMenu3x4Data refills the
                             ' grid, so focus can be placed relative to it afterwards.
-                            Dim objt As Object
-                            objt = selectedButton_
+                            Dim savedButton As Object
+                            savedButton = selectedButton_
 
                             ' The xmld node events are detached for the whole remove and
                             ' insert sequence, so their handlers do not see the in-between states.
@@ -589,10 +589,10 @@ Partial Public Class MenuEditorForm
                                 End If
                             Next
 
-                            ' objt is the button that was selected before the refill. Moving up
+                            ' savedButton is the button that was selected before the refill. Moving up
                             ' selects the button before it, which now shows the moved item.
                             If Not bNoDraw Then
-                                SetM1FocusAfterMove(objt, True)
+                                SetM1FocusAfterMove(savedButton, True)
                             Else
                                 MsgBox("Menu do not display tag in 2 cases:" & vbNewLine & _
                                        "1) if tag contain attribute: replace='next'" & vbNewLine & _
@@ -603,7 +603,7 @@ Partial Public Class MenuEditorForm
                                        "MenuEditor")
                                 ' The item is hidden behind an undrawn element, so the same button
                                 ' is clicked again to refresh the selection.
-                                mb_Click(objt, Nothing)
+                                mb_Click(savedButton, Nothing)
                             End If
                         End If
                     End If

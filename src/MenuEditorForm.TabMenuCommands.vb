@@ -144,7 +144,6 @@ Partial Public Class MenuEditorForm
 
             If Not IsNothing(TPG.Tag) Then
 
-                Dim Obj_Copy As Object = selectedButton_
                 Dim xmln As XmlNode, _
                     xmls As XmlNode = CType(TPG.Tag, XmlNode)
 
@@ -209,19 +208,20 @@ Partial Public Class MenuEditorForm
                             If MsgBox("Do you realy whant delete this item?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "MenuEditor") = MsgBoxResult.Yes Then
 
                                 'check if element contain sub items
-                                Dim CHLDS As Boolean = False
+                                Dim bKeepSubMenu As Boolean = False
 
-                                ' Only the first "menu" child triggers the extra prompt. CHLDS =
-                                ' True means the user declined, and then nothing is deleted.
+                                ' Only the first "menu" child triggers the extra prompt.
+                                ' bKeepSubMenu = True means the user declined, and then nothing
+                                ' is deleted.
                                 If xmlMenu.HasChildNodes Then
                                     For Each xm_ As XmlNode In xmlMenu.ChildNodes
 
                                         If xm_.Name.Trim.ToLower.Equals("menu") Then
                                             If MsgBox("Element contain child items (Sub Menu). All subitems will be deleted." & vbNewLine & "Do you rely whant delete item?", _
                                             MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "MenuEditor") = MsgBoxResult.Yes Then
-                                                CHLDS = False
+                                                bKeepSubMenu = False
                                             Else
-                                                CHLDS = True
+                                                bKeepSubMenu = True
                                             End If
                                             Exit For
                                         End If
@@ -229,7 +229,7 @@ Partial Public Class MenuEditorForm
 
                                 End If
 
-                                If Not CHLDS Then
+                                If Not bKeepSubMenu Then
 
                                     ' The tree node and the XML node are removed together, and the
                                     ' method exits at once because the tree collection being
@@ -387,14 +387,14 @@ Partial Public Class MenuEditorForm
                             xml_pP.RemoveChild(xml_pC)
                             xml_pP.InsertBefore(xml_R, xml_)
 
-                            Dim ind_ As Object = tcMenu.SelectedIndex
+                            Dim nSelIndex As Integer = tcMenu.SelectedIndex
 
                             ' A target that the menu view does not show has no tab of its own, so
                             ' the selected tab index stays the same instead of moving back by one.
                             If Not bMoveOne Then
-                                FillMenuTabData(tvMenu.SelectedNode, ind_ - 1)
+                                FillMenuTabData(tvMenu.SelectedNode, nSelIndex - 1)
                             Else
-                                FillMenuTabData(tvMenu.SelectedNode, ind_)
+                                FillMenuTabData(tvMenu.SelectedNode, nSelIndex)
                             End If
 
                             ReloadInnerXml()
@@ -409,25 +409,25 @@ Partial Public Class MenuEditorForm
 
                                 Dim xml_tmp As XmlNode 'For ID
                                 Dim tvn_R As TreeNode
-                                Dim int_ As Integer
+                                Dim nOldIndex As Integer
                                 For Each tv_ As TreeNode In .Nodes
 
                                     xml_tmp = CType(tv_.Tag, XmlNode)
 
                                     If Not IsNothing(xml_tmp) AndAlso xml_tmp Is xml_pC Then
 
-                                        int_ = tv_.Index
+                                        nOldIndex = tv_.Index
                                         ' The clone keeps the tree node's text and images, and its
                                         ' tag is rebound to the new XML node so later lookups by
                                         ' identity still work.
                                         tvn_R = CType(tv_.Clone, TreeNode)
                                         tvn_R.Tag = xml_R
                                         tv_.Remove()
-                                        ' After the old node at int_ is removed, inserting at int_
-                                        ' - 1 puts the copy before its former neighbour. For
-                                        ' example, a node at index 3 is removed and reinserted at
-                                        ' 2.
-                                        .Nodes.Insert(int_ - 1, tvn_R)
+                                        ' After the old node at nOldIndex is removed, inserting
+                                        ' at nOldIndex - 1 puts the copy before its former
+                                        ' neighbour. For example, a node at index 3 is removed
+                                        ' and reinserted at 2.
+                                        .Nodes.Insert(nOldIndex - 1, tvn_R)
                                         Exit For
 
                                     End If
@@ -516,14 +516,14 @@ Partial Public Class MenuEditorForm
                             xml_pP.RemoveChild(xml_pC)
                             xml_pP.InsertAfter(xml_R, xml_)
 
-                            Dim ind_ As Object = tcMenu.SelectedIndex
+                            Dim nSelIndex As Integer = tcMenu.SelectedIndex
 
                             ' Same rule as moving up: a hidden target keeps the tab index,
                             ' otherwise the selection follows the item one tab forward.
                             If Not bMoveOne Then
-                                FillMenuTabData(tvMenu.SelectedNode, ind_ + 1)
+                                FillMenuTabData(tvMenu.SelectedNode, nSelIndex + 1)
                             Else
-                                FillMenuTabData(tvMenu.SelectedNode, ind_)
+                                FillMenuTabData(tvMenu.SelectedNode, nSelIndex)
                             End If
 
                             ReloadInnerXml()
@@ -536,7 +536,7 @@ Partial Public Class MenuEditorForm
                             'Update TVW Menu
                             Dim xml_tmp As XmlNode 'For ID
                             Dim tvn_R As TreeNode
-                            Dim int_ As Integer
+                            Dim nOldIndex As Integer
 
                             For Each tv_ As TreeNode In tvMenu.SelectedNode.Nodes
 
@@ -544,14 +544,14 @@ Partial Public Class MenuEditorForm
 
                                 If Not IsNothing(xml_tmp) AndAlso xml_tmp Is xml_pC Then
 
-                                    int_ = tv_.Index
+                                    nOldIndex = tv_.Index
                                     tvn_R = CType(tv_.Clone, TreeNode)
                                     tvn_R.Tag = xml_R
                                     tv_.Remove()
-                                    ' After removal the following nodes shift down by one, so int_
+                                    ' After removal the following nodes shift down by one, so nOldIndex
                                     ' + 1 lands after the former next node. For example, index 3
                                     ' goes to 4, behind the node that slid from 4 to 3.
-                                    tvMenu.SelectedNode.Nodes.Insert(int_ + 1, tvn_R)
+                                    tvMenu.SelectedNode.Nodes.Insert(nOldIndex + 1, tvn_R)
                                     Exit For
 
                                 End If
@@ -653,7 +653,6 @@ Partial Public Class MenuEditorForm
             Dim LVI As ListViewItem = lvItems.SelectedItems(0)
             If Not IsNothing(LVI.Tag) Then
 
-                Dim Obj_Copy As Object = selectedButton_
 
                 Dim xmln As XmlNode, _
                     xmlx As XmlNode = CType(LVI.Tag, XmlNode)
