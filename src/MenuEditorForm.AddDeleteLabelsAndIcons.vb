@@ -275,16 +275,16 @@ Partial Public Class MenuEditorForm
     linkNod.Attributes.Append(jsp)
 
     ''-------------find last 'icon' node or last 'label' node
-    Dim laic As XmlNode = Nothing
+    Dim lastLabelOrIcon As XmlNode = Nothing
     Dim strn As String
     For Each nod As XmlNode In xNode.ChildNodes
       strn = nod.Name.ToLower
       If strn.Equals("label") OrElse strn.Equals("icon") Then
-        laic = nod
+        lastLabelOrIcon = nod
       End If
     Next
-    If Not IsNothing(laic) Then        '-------------------para icon or label
-      xNode.InsertAfter(linkNod, laic)
+    If Not IsNothing(lastLabelOrIcon) Then
+      xNode.InsertAfter(linkNod, lastLabelOrIcon)
     Else
       ' With no label or icon, the link takes the first position, or is appended when xNode has no
       ' children.

@@ -308,16 +308,16 @@ Partial Public Class MenuEditorForm
                 Dim at_pos As XmlAttribute = xmld.CreateAttribute("pos")
                 at_pos.Value = "selected"
                 xmlIcon_sel.Attributes.Append(at_pos)
-                Dim at_sors As XmlAttribute = xmld.CreateAttribute("source")
-                at_sors.Value = "file"
-                xmlIcon_sel.Attributes.Append(at_sors)
+                Dim at_source As XmlAttribute = xmld.CreateAttribute("source")
+                at_source.Value = "file"
+                xmlIcon_sel.Attributes.Append(at_source)
                 Dim xmlIcon_nSel As XmlNode = xmld.CreateElement("icon")
                 Dim at_pos_ns As XmlAttribute = xmld.CreateAttribute("pos")
                 at_pos_ns.Value = "unselected"
                 xmlIcon_nSel.Attributes.Append(at_pos_ns)
-                Dim at_sors_ns As XmlAttribute = xmld.CreateAttribute("source")
-                at_sors_ns.Value = "file"
-                xmlIcon_nSel.Attributes.Append(at_sors_ns)
+                Dim at_source_ns As XmlAttribute = xmld.CreateAttribute("source")
+                at_source_ns.Value = "file"
+                xmlIcon_nSel.Attributes.Append(at_source_ns)
                 Ret.AppendChild(xmlIcon_sel)
                 Ret.AppendChild(xmlIcon_nSel)
             Else
@@ -325,9 +325,9 @@ Partial Public Class MenuEditorForm
                 Dim at_pos As XmlAttribute = xmld.CreateAttribute("pos")
                 at_pos.Value = "left"
                 xmlIcon.Attributes.Append(at_pos)
-                Dim at_sors As XmlAttribute = xmld.CreateAttribute("source")
-                at_sors.Value = "file"
-                xmlIcon.Attributes.Append(at_sors)
+                Dim at_source As XmlAttribute = xmld.CreateAttribute("source")
+                at_source.Value = "file"
+                xmlIcon.Attributes.Append(at_source)
                 Ret.AppendChild(xmlIcon)
             End If
         End If
@@ -473,7 +473,7 @@ Partial Public Class MenuEditorForm
 
 #Region "Move Do Up Down Del"
     Private Sub btnEl_UP_Click(sender As Object, e As EventArgs) Handles btnEl_UP.Click
-        Dim xmleledim As XmlNode = Nothing
+        Dim xmlPrevElement As XmlNode = Nothing
         Dim xmlSel As XmlNode = tvMenu.SelectedNode.Tag
         If Not IsNothing(xmlSel) Then
             Dim xmlParent As XmlNode = xmlSel.ParentNode
@@ -484,11 +484,11 @@ Partial Public Class MenuEditorForm
                     If xn Is xmlSel Then
                         Exit For
                     End If
-                    xmleledim = xn
+                    xmlPrevElement = xn
                 End If
             Next
-            If Not IsNothing(xmleledim) Then
-                Dim xmlEl As XmlNode = xmleledim
+            If Not IsNothing(xmlPrevElement) Then
+                Dim xmlEl As XmlNode = xmlPrevElement
 
                 RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
                 RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
@@ -531,7 +531,7 @@ Partial Public Class MenuEditorForm
     End Sub
 
     Private Sub btnEl_Down_Click(sender As Object, e As EventArgs) Handles btnEl_Down.Click
-        Dim xmleledim As XmlNode = Nothing
+        Dim xmlPrevElement As XmlNode = Nothing
         Dim xmlSel As XmlNode = tvMenu.SelectedNode.Tag
         If Not IsNothing(xmlSel) Then
             Dim xmlParent As XmlNode = xmlSel.ParentNode
@@ -541,7 +541,7 @@ Partial Public Class MenuEditorForm
             For Each xn As XmlNode In xmlParent.ChildNodes
                 If xn.Name.ToLower.Equals("element") Then
                     If bsearch Then
-                        xmleledim = xn
+                        xmlPrevElement = xn
                         Exit For
                     End If
                     If xn Is xmlSel Then
@@ -550,8 +550,8 @@ Partial Public Class MenuEditorForm
                     End If
                 End If
             Next
-            If Not IsNothing(xmleledim) Then
-                Dim xmlEl As XmlNode = xmleledim
+            If Not IsNothing(xmlPrevElement) Then
+                Dim xmlEl As XmlNode = xmlPrevElement
 
                 RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
                 RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted

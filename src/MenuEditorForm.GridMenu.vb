@@ -342,7 +342,7 @@ Partial Public Class MenuEditorForm
         ' The menu node is also kept in the second tab page's Tag.
         Me.tabViever.TabPages(1).Tag = xmlnode
         Dim ncounter As Integer = 0
-        Dim nhiglight As Integer = 0
+        Dim nHighlight As Integer = 0
 
         Me.btnADD_M1_ACCELER.Enabled = True
         Me.btnADD_M1_ACCELER.Tag = xmlnode
@@ -412,9 +412,9 @@ Partial Public Class MenuEditorForm
                 Try
                     ' CInt uses the current culture and banker's rounding. For example, "3" gives
                     ' 3 and "2.5" gives 2, while an empty or non-numeric text falls back to 0.
-                    nhiglight = CInt(Me.tbMenu1_Hilight.Text)
+                    nHighlight = CInt(Me.tbMenu1_Hilight.Text)
                 Catch ex As Exception
-                    nhiglight = 0
+                    nHighlight = 0
                 End Try
             End If
             If xmlnodeTmp.Name.ToLower.Equals(STR_ELEMENT) Then
@@ -515,8 +515,8 @@ Partial Public Class MenuEditorForm
                 End If
             End If
         Next
-        ' nhiglight is 0 when there is no highlight child or when its text is not numeric.
-        Me.SetDefaultButton(nhiglight, Me.nbtnCounter_)
+        ' nHighlight is 0 when there is no highlight child or when its text is not numeric.
+        Me.SetDefaultButton(nHighlight, Me.nbtnCounter_)
     End Sub
 
 #End Region

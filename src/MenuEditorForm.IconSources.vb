@@ -222,11 +222,11 @@ Partial Public Class MenuEditorForm
                 ' afterwards. This relies on the refill keeping the item order; otherwise a
                 ' different item ends up selected.
                 If (lvItems.SelectedIndices.Count > 0) Then
-                    Dim nSelectedIndeces As Integer = lvItems.SelectedIndices.Item(0)
+                    Dim nSelectedIndex As Integer = lvItems.SelectedIndices.Item(0)
                     m_bFillManual = False
                     FillMenuListData(tvMenu.SelectedNode, 0)
                     lvItems.SelectedIndices.Clear()
-                    lvItems.SelectedIndices.Add(nSelectedIndeces)
+                    lvItems.SelectedIndices.Add(nSelectedIndex)
                     ' The focused item is moved to the restored selection so keyboard focus
                     ' follows it.
                     lvItems.FocusedItem = lvItems.SelectedItems.Item(0)
@@ -246,11 +246,11 @@ Partial Public Class MenuEditorForm
         If m_bFillManual Then
             If Not (IsNothing(tvMenu.SelectedNode)) Then
                 If (lvItems.SelectedIndices.Count > 0) Then
-                    Dim nSelectedIndeces As Integer = lvItems.SelectedIndices.Item(0)
+                    Dim nSelectedIndex As Integer = lvItems.SelectedIndices.Item(0)
                     m_bFillManual = False
                     FillMenuListData(tvMenu.SelectedNode, 0)
                     lvItems.SelectedIndices.Clear()
-                    lvItems.SelectedIndices.Add(nSelectedIndeces)
+                    lvItems.SelectedIndices.Add(nSelectedIndex)
                     lvItems.FocusedItem = lvItems.SelectedItems.Item(0)
                     m_bFillManual = True
                 End If
@@ -633,11 +633,11 @@ Partial Public Class MenuEditorForm
             If res_ Then
                 If Not (IsNothing(tvMenu.SelectedNode)) Then
                     If (lvItems.SelectedIndices.Count > 0) Then
-                        Dim nSelectedIndeces As Integer = lvItems.SelectedIndices.Item(0)
+                        Dim nSelectedIndex As Integer = lvItems.SelectedIndices.Item(0)
                         m_bFillManual = False
                         FillMenuListData(tvMenu.SelectedNode, 0)
                         lvItems.SelectedIndices.Clear()
-                        lvItems.SelectedIndices.Add(nSelectedIndeces)
+                        lvItems.SelectedIndices.Add(nSelectedIndex)
                         lvItems.FocusedItem = lvItems.SelectedItems.Item(0)
                         m_bFillManual = True
                     End If
@@ -652,11 +652,11 @@ Partial Public Class MenuEditorForm
             If res_ Then
                 If Not (IsNothing(tvMenu.SelectedNode)) Then
                     If (lvItems.SelectedIndices.Count > 0) Then
-                        Dim nSelectedIndeces As Integer = lvItems.SelectedIndices.Item(0)
+                        Dim nSelectedIndex As Integer = lvItems.SelectedIndices.Item(0)
                         m_bFillManual = False
                         FillMenuListData(tvMenu.SelectedNode, 0)
                         lvItems.SelectedIndices.Clear()
-                        lvItems.SelectedIndices.Add(nSelectedIndeces)
+                        lvItems.SelectedIndices.Add(nSelectedIndex)
                         lvItems.FocusedItem = lvItems.SelectedItems.Item(0)
                         m_bFillManual = True
                     End If

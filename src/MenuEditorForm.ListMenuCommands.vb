@@ -136,7 +136,7 @@ Partial Public Class MenuEditorForm
                 Dim xmlItemParent As XmlNode = xmlItem.ParentNode
                 If Not IsNothing(xmlItemParent) Then
                     '---------clasic finde previos
-                    Dim xmlItemPrevios As XmlNode = Nothing
+                    Dim xmlItemPrevious As XmlNode = Nothing
                     ' Only "element" siblings count as neighbours. "menu", "link" and other nodes
                     ' are stepped over and keep their places.
                     For Each xmlItemChild As XmlNode In xmlItemParent.ChildNodes
@@ -144,25 +144,25 @@ Partial Public Class MenuEditorForm
                             If xmlItemChild Is xmlItem Then
                                 Exit For
                             Else
-                                xmlItemPrevios = xmlItemChild
+                                xmlItemPrevious = xmlItemChild
                             End If
                         End If
                     Next
-                    If Not IsNothing(xmlItemPrevios) Then
+                    If Not IsNothing(xmlItemPrevious) Then
                         '--------------long replace
-                        Dim xmlItemChangeWith As XmlNode = xmlItemPrevios
+                        Dim xmlItemChangeWith As XmlNode = xmlItemPrevious
                         If Not IsNothing(xmlItemChangeWith) Then
                             '----------- check if is replace next
-                            Dim iReplaseNext As Boolean = False
+                            Dim iReplaceNext As Boolean = False
                             ' The neighbour is hidden from the list when it has replace="next".
                             ' When that happens the list index of the moved row does not change.
                             If Not IsNothing(xmlItemChangeWith.Attributes("replace")) Then
-                                If xmlItemChangeWith.Attributes("replace").Value.ToLower.Equals("next") Then iReplaseNext = True
+                                If xmlItemChangeWith.Attributes("replace").Value.ToLower.Equals("next") Then iReplaceNext = True
                             End If
                             ' Both marker strings must occur past the first character of the id,
                             ' because a match at index 0 gives 0 and fails "> 0".
                             If xmlItemChangeWith.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso xmlItemChangeWith.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
-                                iReplaseNext = True
+                                iReplaceNext = True
                             End If
                             '-------------
                             RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
@@ -175,7 +175,7 @@ Partial Public Class MenuEditorForm
                             xmlItemParent.InsertBefore(xmlCloned, xmlItemChangeWith)
                             Dim indexInsert As Object = lvItems.SelectedIndices(0)
                             '--------replace next 
-                            If Not iReplaseNext Then
+                            If Not iReplaceNext Then
                                 ' Example: moving the row at index 3 past a visible element
                                 ' reselects index 2. Moving it past a hidden one keeps index 3,
                                 ' because the hidden neighbour has no row.
@@ -192,7 +192,7 @@ Partial Public Class MenuEditorForm
                             '-------------long replace end
                             Dim tvMenuParent As TreeNode = tvMenu.SelectedNode
                             ' The tree shows hidden elements too, so the tree node always moves
-                            ' one place, whatever iReplaseNext says.
+                            ' one place, whatever iReplaceNext says.
                             For Each tnAncestors As TreeNode In tvMenuParent.Nodes
                                 Dim xmlAncestorsChild As XmlNode = tnAncestors.Tag
                                 If Not IsNothing(xmlAncestorsChild) Then
@@ -209,7 +209,7 @@ Partial Public Class MenuEditorForm
                                     End If
                                 End If
                             Next
-                            If iReplaseNext Then
+                            If iReplaceNext Then
                                 MsgBox("Menu do not display tag in 2 cases:" + vbNewLine + _
                                         "1) if tag contain attribute: replace='next'" + vbNewLine + _
                                         "2) if tag ID contain: '_AccessoryHook' (exmpl.: Entertainment_AccessoryHook1_Id)" + vbNewLine + vbNewLine + _
@@ -247,14 +247,14 @@ Partial Public Class MenuEditorForm
                         Dim xmlItemOf As XmlNode = xmlItemNext
                         If Not IsNothing(xmlItemOf) Then
                             '----------- check if is replace next
-                            Dim iReplaseNext As Boolean = False
+                            Dim iReplaceNext As Boolean = False
                             If Not IsNothing(xmlItemOf.Attributes("replace")) Then
-                                If xmlItemOf.Attributes("replace").Value.ToLower.Equals("next") Then iReplaseNext = True
+                                If xmlItemOf.Attributes("replace").Value.ToLower.Equals("next") Then iReplaceNext = True
                             End If
                             ' The hidden-id test works the same way as for the upward move. Both
                             ' markers must be found past index 0.
                             If xmlItemOf.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso xmlItemOf.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
-                                iReplaseNext = True
+                                iReplaceNext = True
                             End If
                             '-------------
                             RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
@@ -267,7 +267,7 @@ Partial Public Class MenuEditorForm
                             xmlItemParent.InsertAfter(xmlCloned, xmlItemOf)
                             Dim indexInsert As Object = lvItems.SelectedIndices(0)
                             '--------replace next 
-                            If Not iReplaseNext Then
+                            If Not iReplaceNext Then
                                 ' A visible neighbour shifts the selection down one row. A hidden
                                 ' neighbour leaves it at the same index.
                                 FillMenuListData(tvMenu.SelectedNode, indexInsert + 1)
@@ -299,7 +299,7 @@ Partial Public Class MenuEditorForm
                                     End If
                                 End If
                             Next
-                            If iReplaseNext Then
+                            If iReplaceNext Then
                                 MsgBox("Menu do not display tag in 2 cases:" + vbNewLine + _
                                         "1) if tag contain attribute: replace='next'" + vbNewLine + _
                                         "2) if tag ID contain: '_AccessoryHook' (exmpl.: Entertainment_AccessoryHook1_Id)" + vbNewLine + vbNewLine + _

@@ -312,14 +312,14 @@ Partial Public Class MenuEditorForm
         Dim fi As FileInfo = New FileInfo(AppPath)
         AppPath = fi.DirectoryName()
         AppPath = AppPath & "\Settings\accessoryhooks.txt"
-        Dim flp As dlgAccessoryHooks = New dlgAccessoryHooks
-        flp.FilePath = AppPath
+        Dim dlgHooks As dlgAccessoryHooks = New dlgAccessoryHooks
+        dlgHooks.FilePath = AppPath
         ' The dialog reads its choices from Settings\accessoryhooks.txt next to the executable.
-        flp.Init(Nothing)
-        Dim dlgResult As DialogResult = flp.ShowDialog()
-        flp.Dispose()
+        dlgHooks.Init(Nothing)
+        Dim dlgResult As DialogResult = dlgHooks.ShowDialog()
+        dlgHooks.Dispose()
         If dlgResult = DialogResult.OK Then
-            Dim el As String = flp.SelectedItem
+            Dim el As String = dlgHooks.SelectedItem
             If Not IsNothing(el) AndAlso Not IsNothing(tvMenu.SelectedNode) AndAlso Not IsNothing(tvMenu.SelectedNode.Tag) Then
                 Dim top As XmlNode = CType(tvMenu.SelectedNode.Tag, System.Xml.XmlNode)
                 ' Duplicate hook check, ignoring case, against element children only. A duplicate
