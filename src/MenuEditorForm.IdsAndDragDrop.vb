@@ -520,11 +520,11 @@ Partial Public Class MenuEditorForm
         If e.Button = Windows.Forms.MouseButtons.Right Then
             ' This packs the point as lParam, with y in the high word and x in the low word.
             ' Example: x=30, y=10 gives 10*65536+30 = 655390.
-            Dim string2change As String = CStr(e.Y * 65536 + e.X)
+            Dim lParam As Integer = e.Y * 65536 + e.X
             ' A left button down/up (WM_LBUTTONDOWN, WM_LBUTTONUP, wParam MK_LBUTTON) is simulated
             ' so the tab under a right-click becomes SelectedTab before the menu reads it.
-            SendMessage(tcMenu.Handle, &H201, 1, CInt(string2change))
-            SendMessage(tcMenu.Handle, &H202, 1, CInt(string2change))
+            SendMessage(tcMenu.Handle, &H201, 1, lParam)
+            SendMessage(tcMenu.Handle, &H202, 1, lParam)
             ShowBtnContextMenu(sender, e)
         End If
     End Sub

@@ -580,7 +580,7 @@ Partial Public Class MenuEditorForm
                                         nPos = tvd.Index 'Must be CurrentIndex - 1
 
                                         objTVNode = DirectCast(tvd.Clone(), System.Windows.Forms.TreeNode)
-                                        objTVNode.Tag = CType(ndParent, System.Xml.XmlNode)
+                                        objTVNode.Tag = ndParent
 
                                         tvd.Remove()
                                         tvn.Nodes.Insert((nPos - 1), DirectCast(objTVNode, System.Windows.Forms.TreeNode))
