@@ -6,7 +6,7 @@ Partial Public Class MenuEditorForm
     Inherits System.Windows.Forms.Form
 
 
-#Region "Click func"
+#Region "Menu(3x4)"
 
 #Region "Clear Control data"
 

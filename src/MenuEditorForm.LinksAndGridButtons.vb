@@ -1,11 +1,6 @@
 Partial Public Class MenuEditorForm
     Inherits System.Windows.Forms.Form
 
-#Region "Accesory"
-
-
-#End Region
-
 #Region "Menu Element"
 
 #Region "Menu 1"

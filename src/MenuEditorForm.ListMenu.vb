@@ -4,7 +4,7 @@ Imports System.IO
 Partial Public Class MenuEditorForm
     Inherits System.Windows.Forms.Form
 
-#Region "Element3"
+#Region "Menu(List)"
 
     ''' <summary>
     ''' Returns every entry control to an empty, disabled state and drops the XML nodes held in Tag,

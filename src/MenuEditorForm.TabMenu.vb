@@ -5,23 +5,6 @@ Imports System.Xml
 Partial Public Class MenuEditorForm
 	Inherits System.Windows.Forms.Form
 
-#Region " Windows Data "
-#End Region
-
-
-#Region "XML Namespace Data"
-	'Menu
-	'Element
-	'Nodes of Elements
-	'Attributes of Nodes of Elements
-#End Region
-
-
-#Region " Private Data "
-
-
-#End Region
-
 	Private Sub FillMenuTabData(ByVal Node As TreeNode, Optional ByVal nSelIndex As Int32 = 0)
 		ClearM2()
 		btnM2_DelCurMenu.Enabled = True
