@@ -273,7 +273,7 @@ Partial Public Class MenuEditorForm
                                 ' "icons/ok.png" give "C:\menus\icons\ok.png". InnerText turns
                                 ' an escaped character such as "&amp;" back into "&" in the path.
                                 sfilename = dirPath_ + IO.Path.DirectorySeparatorChar + xmlnodeTmp.InnerText.Replace("/", IO.Path.DirectorySeparatorChar)
-                                btn_.AccessibleDescription = (sfilename)
+                                btn_.AccessibleDescription = sfilename
                             End If
                         End If
                         If (xmlnodeTmp.Attributes(STR_ELEMENT_NODE_ICON_ATTR_POS).Value.ToLower.Equals("unselected")) Then
@@ -293,7 +293,7 @@ Partial Public Class MenuEditorForm
 
                                 Dim sfilename As String = ""
                                 sfilename = dirPath_ + IO.Path.DirectorySeparatorChar + xmlnodeTmp.InnerText.Replace("/", IO.Path.DirectorySeparatorChar)
-                                btn_.AccessibleName = (sfilename)
+                                btn_.AccessibleName = sfilename
                                 ' For the STR_MENU_ATTR_LAYOUT_DESKTOPFS layout the file is opened
                                 ' only to check that it loads. The button shows no image, and it
                                 ' turns red if Image.FromFile fails. Other layouts put the loaded
@@ -375,7 +375,7 @@ Partial Public Class MenuEditorForm
             ' Without a layout attribute this throws into the empty Catch. slayout then stays an
             ' empty string and is passed on as is, and the combo box keeps no Tag.
             slayout = xmlnode.Attributes(STR_MENU_ATTR_LAYOUT).Value
-            Me.cmbMenu1_Layout.Text = (slayout)
+            Me.cmbMenu1_Layout.Text = slayout
             Me.cmbMenu1_Layout.Tag = xmlnode
             If slayout.Trim.ToLower.Equals(STR_MENU_ATTR_LAYOUT_DESKTOPFS) Then
 
@@ -385,7 +385,7 @@ Partial Public Class MenuEditorForm
 
         Catch ex As Exception
         End Try
-        Me.slayout_ = (slayout)
+        Me.slayout_ = slayout
         Me.lbWarningElMore12.Visible = False
         Me.btnM1_Add.Enabled = True
         For Each xmlnodeTmp In xmlnode.ChildNodes
@@ -397,8 +397,8 @@ Partial Public Class MenuEditorForm
                 Me.btnDEL_M1_ACCELER.Tag = xmlnodeTmp
 
                 Me.tbMenu1_Accelerator.Enabled = True
-                Me.tbMenu1_Accelerator.Tag = (xmlnodeTmp)
-                Me.tbMenu1_Accelerator.Text = (xmlnodeTmp.InnerText)
+                Me.tbMenu1_Accelerator.Tag = xmlnodeTmp
+                Me.tbMenu1_Accelerator.Text = xmlnodeTmp.InnerText
 
             End If
             If xmlnodeTmp.Name.ToLower.Equals("highlight") Then
@@ -407,8 +407,8 @@ Partial Public Class MenuEditorForm
                 Me.btnDEL_M1_HIGHL.Tag = xmlnodeTmp
 
                 Me.tbMenu1_Hilight.Enabled = True
-                Me.tbMenu1_Hilight.Tag = (xmlnodeTmp)
-                Me.tbMenu1_Hilight.Text = (xmlnodeTmp.InnerXml)
+                Me.tbMenu1_Hilight.Tag = xmlnodeTmp
+                Me.tbMenu1_Hilight.Text = xmlnodeTmp.InnerXml
                 Try
                     ' CInt uses the current culture and banker's rounding. For example, "3" gives
                     ' 3 and "2.5" gives 2, while an empty or non-numeric text falls back to 0.

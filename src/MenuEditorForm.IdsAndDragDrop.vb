@@ -400,7 +400,7 @@ Partial Public Class MenuEditorForm
     ''' from its own Tag. In tab mode the desktop and TabMenu layouts are disabled, which leaves
     ''' only the row layouts.
     ''' </summary>
-    Private Sub SetTuAllMenuItemCurrentTag(ByVal xmNode As XmlNode, Optional ByVal bTabMode As Boolean = False)
+    Private Sub SetContextMenuTag(ByVal xmNode As XmlNode, Optional ByVal bTabMode As Boolean = False)
 
         cmsBtnMenu.Tag = xmNode 'ON cmsBtnMenu (BtnContexMenu)
 
@@ -475,7 +475,7 @@ Partial Public Class MenuEditorForm
                 End If
 
                 Dim xmNode As XmlNode = oBtn.Tag
-                SetTuAllMenuItemCurrentTag(xmNode, bTabControl)
+                SetContextMenuTag(xmNode, bTabControl)
 
                 Dim bHasChild As Boolean = False
                 For Each xmChild As XmlNode In xmNode.ChildNodes

@@ -578,7 +578,7 @@ Partial Public Class MenuEditorForm
                                         objTVNode.Tag = ndParent
 
                                         tvd.Remove()
-                                        tvn.Nodes.Insert((nPos - 1), DirectCast(objTVNode, System.Windows.Forms.TreeNode))
+                                        tvn.Nodes.Insert(nPos - 1, objTVNode)
                                         Exit For
                                     End If
                                 End If
