@@ -14,18 +14,15 @@ Partial Public Class MenuEditorForm
     Private components As System.ComponentModel.IContainer
 
     ''' <summary>
-    ''' A String field that stays Nothing until assigned. String.IsNullOrEmpty treats Nothing and ""
-    ''' alike when testing whether it was set.
+    ''' The folder of the open menu file; icon file names are relative to it.
     ''' </summary>
     Private dirPath_ As String
     ''' <summary>
-    ''' Holds a reference to a TreeNode, not a copy. If that node is removed from tvMenu or the tree
-    ''' is rebuilt, the reference still points at the detached node. Its TreeView property then
-    ''' returns Nothing, so check it before use.
+    ''' The tree node shown last; selecting it again does not fill the tabs again.
     ''' </summary>
     Private trSelBeforeNode As TreeNode
     ''' <summary>
-    ''' Nothing until assigned. VB's = treats that as equal to "", which String.Equals does not.
+    ''' The layout of the grid menu shown, Nothing when the grid is cleared.
     ''' </summary>
     Private slayout_ As String
     ''' <summary>
