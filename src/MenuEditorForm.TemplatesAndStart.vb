@@ -6,7 +6,7 @@ Imports System.Runtime.InteropServices
 Partial Public Class MenuEditorForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub tsSpecial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsTemplate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Dim newfi As System.IO.FileInfo
             Dim fsName As String

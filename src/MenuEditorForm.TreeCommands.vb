@@ -565,7 +565,7 @@ Partial Public Class MenuEditorForm
             For Each dir In di.GetDirectories
                 ' Each subfolder of Settings\Menu becomes one template entry. Its menu.ml path is
                 ' kept in ToolTipText. A missing folder leaves only the two fixed entries.
-                Dim MenuItem As ToolStripItem = Me.CreateToolStripMenuItem.DropDownItems.Add(dir.Name, Nothing, AddressOf tsSpecial_Click)
+                Dim MenuItem As ToolStripItem = Me.CreateToolStripMenuItem.DropDownItems.Add(dir.Name, Nothing, AddressOf tsTemplate_Click)
                 MenuItem.ToolTipText = AppPath & "\" & dir.Name & "\menu.ml"
             Next
         Catch ex As Exception

@@ -63,7 +63,6 @@ Public Class dlgAccessoryHooks
         End If
         Try
             Using sr As StreamReader = New StreamReader(sPath)
-                Dim iCount As Integer = 0
                 While sr.Peek() >= 0
                     Dim sLine As String = sr.ReadLine
                     If Not IsNothing(sLine) Then
