@@ -1040,11 +1040,11 @@ Partial Class MenuEditorForm
         Me.GroupBox3.Controls.Add(Me.Label8)
         Me.GroupBox3.Location = New System.Drawing.Point(279, 134)
         Me.GroupBox3.Name = "GroupBox3"
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
-        InitializeComponentPart6()
+        InitializeElementTab()
+        InitializeGridTab()
+        InitializeTabMenuTab()
+        InitializeListMenuTab()
+        InitializePanels()
     End Sub
 
     Friend WithEvents mb1 As System.Windows.Forms.Button

@@ -3,7 +3,7 @@ Partial Public Class MenuEditorForm
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeGridTab()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MenuEditorForm))
         Me.CreateElementToolStripMenuItem.Text = "Create Element"
         '

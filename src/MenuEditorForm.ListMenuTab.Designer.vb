@@ -5,7 +5,7 @@ Partial Class MenuEditorForm
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeListMenuTab()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MenuEditorForm))
         Label87.Size = New System.Drawing.Size(26, 13)
         Label87.TabIndex = 3

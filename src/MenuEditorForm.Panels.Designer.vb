@@ -170,7 +170,7 @@ Partial Class MenuEditorForm
     Friend WithEvents Classes As System.Windows.Forms.DataGridViewTextBoxColumn
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart6()
+    Private Sub InitializePanels()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MenuEditorForm))
         '
         'SplitContainer2
