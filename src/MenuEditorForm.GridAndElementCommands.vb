@@ -60,9 +60,8 @@ Partial Public Class MenuEditorForm
 
                             ' The element node itself is moved, so everything below it stays in
                             ' the document.
-                            Dim xmlNew As XmlNode = xml_setEl
                             xmlParent.RemoveChild(xml_setEl)
-                            xmlParent.InsertAfter(xmlNew, xmln_move)
+                            xmlParent.InsertAfter(xml_setEl, xmln_move)
 
                             FillMenu3x4Data(tvMenu.SelectedNode)
                             ReloadInnerXml()
@@ -79,7 +78,7 @@ Partial Public Class MenuEditorForm
                                 If Not IsNothing(tvNodeVeElement) AndAlso (tvNodeVeElement Is xml_setEl) Then
                                     Dim nIndex As Integer = oTreeNode.Index
                                     Dim tvNewParent As Windows.Forms.TreeNode = oTreeNode.Clone
-                                    tvNewParent.Tag = xmlNew
+                                    tvNewParent.Tag = xml_setEl
                                     oTreeNode.Remove()
                                     ' The node is removed before this insert, so nIndex + 1 lands
                                     ' after the sibling that moved up into its slot. For example,
@@ -494,9 +493,8 @@ Partial Public Class MenuEditorForm
                 RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                 RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                Dim xmlNew As XmlNode = xmlSel
                 xmlParent.RemoveChild(xmlSel)
-                xmlParent.InsertBefore(xmlNew, xmlEl)
+                xmlParent.InsertBefore(xmlSel, xmlEl)
 
                 ReloadInnerXml()
                 WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", Color.DarkRed)
@@ -511,7 +509,7 @@ Partial Public Class MenuEditorForm
                     If Not IsNothing(tvNodeVeElement) AndAlso (tvNodeVeElement Is xmlSel) Then
                         Dim nIndex As Integer = oTreeNode.Index
                         Dim tvNewParent As Windows.Forms.TreeNode = oTreeNode.Clone
-                        tvNewParent.Tag = xmlNew
+                        tvNewParent.Tag = xmlSel
                         ' The selection is cleared before removing the selected node so the tree
                         ' does not choose a neighbour on its own. The clone is selected right
                         ' after.
@@ -557,9 +555,8 @@ Partial Public Class MenuEditorForm
                 RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                 RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                Dim xmlNew As XmlNode = xmlSel
                 xmlParent.RemoveChild(xmlSel)
-                xmlParent.InsertAfter(xmlNew, xmlEl)
+                xmlParent.InsertAfter(xmlSel, xmlEl)
 
                 ReloadInnerXml()
                 WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", Color.DarkRed)
@@ -574,7 +571,7 @@ Partial Public Class MenuEditorForm
                     If Not IsNothing(tvNodeVeElement) AndAlso (tvNodeVeElement Is xmlSel) Then
                         Dim nIndex As Integer = oTreeNode.Index
                         Dim tvNewParent As Windows.Forms.TreeNode = oTreeNode.Clone
-                        tvNewParent.Tag = xmlNew
+                        tvNewParent.Tag = xmlSel
                         tvMenu.SelectedNode = Nothing
                         oTreeNode.Remove()
                         ' This is the same remove-then-insert pattern as the grid move: with

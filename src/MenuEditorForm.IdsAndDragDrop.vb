@@ -303,21 +303,20 @@ Partial Public Class MenuEditorForm
                 nodeTarget.Parent.Nodes.Insert(indexDest, nodeDragged)
 
                 ' The XML node itself is moved, so the tags below it stay in the document.
-                Dim xnode_dragged_clone As System.Xml.XmlNode = xnodeDragged
                 xnodeDraggedParent.RemoveChild(xnodeDragged)
 
                 'Insert VS InsertAfter
                 If indexSrc < indexDest Then
                     If (xnodeDraggedParent Is xnodeTargetParent) Then
-                        xnodeTargetParent.InsertAfter(xnode_dragged_clone, xnodeTarget)
+                        xnodeTargetParent.InsertAfter(xnodeDragged, xnodeTarget)
                     Else
-                        xnodeTargetParent.InsertBefore(xnode_dragged_clone, xnodeTarget)
+                        xnodeTargetParent.InsertBefore(xnodeDragged, xnodeTarget)
                     End If
                 Else
-                    xnodeTargetParent.InsertBefore(xnode_dragged_clone, xnodeTarget)
+                    xnodeTargetParent.InsertBefore(xnodeDragged, xnodeTarget)
                 End If
 
-                nodeDragged.Tag = xnode_dragged_clone 'IMPORTANT
+                nodeDragged.Tag = xnodeDragged 'IMPORTANT
 
             Else
 
@@ -325,10 +324,9 @@ Partial Public Class MenuEditorForm
                 nodeDragged.Remove()
                 nodeTarget.Nodes.Add(nodeDragged)
 
-                Dim xnode_dragged_clone As System.Xml.XmlNode = xnodeDragged
                 xnodeDraggedParent.RemoveChild(xnodeDragged)
-                xnodeTarget.AppendChild(xnode_dragged_clone)
-                nodeDragged.Tag = xnode_dragged_clone 'IMPORTANT
+                xnodeTarget.AppendChild(xnodeDragged)
+                nodeDragged.Tag = xnodeDragged 'IMPORTANT
 
                 'Warning about Link
                 For Each xNodeChild As XmlNode In xnodeTarget.ChildNodes

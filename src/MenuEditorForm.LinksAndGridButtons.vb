@@ -546,10 +546,9 @@ Partial Public Class MenuEditorForm
                             RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
                             ' The node itself is moved, so the tree nodes below it keep tagging
                             ' nodes of the document.
-                            Dim ndParent As System.Xml.XmlNode = nd
 
                             ndPrnt.RemoveChild(nd)
-                            ndPrnt.InsertBefore(ndParent, ndNext)
+                            ndPrnt.InsertBefore(nd, ndNext)
 
                             FillMenu3x4Data(tvMenu.SelectedNode)
                             ReloadInnerXml()
@@ -575,7 +574,7 @@ Partial Public Class MenuEditorForm
                                         nPos = tvd.Index 'Must be CurrentIndex - 1
 
                                         objTVNode = DirectCast(tvd.Clone(), System.Windows.Forms.TreeNode)
-                                        objTVNode.Tag = ndParent
+                                        objTVNode.Tag = nd
 
                                         tvd.Remove()
                                         tvn.Nodes.Insert(nPos - 1, objTVNode)

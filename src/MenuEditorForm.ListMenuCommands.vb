@@ -170,9 +170,8 @@ Partial Public Class MenuEditorForm
                             RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
                             ' The node itself is moved, so the tree nodes below it keep tagging
                             ' nodes of the document.
-                            Dim xmlCloned As XmlNode = xmlItem
                             xmlItemParent.RemoveChild(xmlItem)
-                            xmlItemParent.InsertBefore(xmlCloned, xmlItemChangeWith)
+                            xmlItemParent.InsertBefore(xmlItem, xmlItemChangeWith)
                             Dim indexInsert As Object = lvItems.SelectedIndices(0)
                             '--------replace next 
                             If Not iReplaceNext Then
@@ -200,7 +199,7 @@ Partial Public Class MenuEditorForm
                                         Dim indexNew As Integer = tnAncestors.Index
                                         Dim tvMenuTwo As TreeNode
                                         tvMenuTwo = tnAncestors.Clone
-                                        tvMenuTwo.Tag = xmlCloned
+                                        tvMenuTwo.Tag = xmlItem
                                         tnAncestors.Remove()
                                         '--------insert before previos
                                         tvMenuParent.Nodes.Insert(indexNew - 1, tvMenuTwo)
@@ -260,11 +259,10 @@ Partial Public Class MenuEditorForm
                             RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
                             RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                             RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
-                            Dim xmlCloned As XmlNode = xmlItem
                             xmlItemParent.RemoveChild(xmlItem)
                             ' The node goes directly after the next element, so any non-element
                             ' nodes between the two stay in front of it.
-                            xmlItemParent.InsertAfter(xmlCloned, xmlItemOf)
+                            xmlItemParent.InsertAfter(xmlItem, xmlItemOf)
                             Dim indexInsert As Object = lvItems.SelectedIndices(0)
                             '--------replace next 
                             If Not iReplaceNext Then
@@ -290,7 +288,7 @@ Partial Public Class MenuEditorForm
                                         Dim indexNew As Integer = tnAncestors.Index
                                         Dim tvMenuTwo As TreeNode
                                         tvMenuTwo = tnAncestors.Clone
-                                        tvMenuTwo.Tag = xmlCloned
+                                        tvMenuTwo.Tag = xmlItem
                                         tnAncestors.Remove()
                                         '--------insert after next
                                         tvMenu.SelectedNode.Nodes.Insert(indexNew + 1, tvMenuTwo)

@@ -381,11 +381,9 @@ Partial Public Class MenuEditorForm
                             RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                             RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                            ' The node itself is moved, so xml_R and xml_pC are the same node and
-                            ' the tags below it stay in the document.
-                            Dim xml_R As XmlNode = xml_pC
+                            ' The node itself is moved, so the tags below it stay in the document.
                             xml_pP.RemoveChild(xml_pC)
-                            xml_pP.InsertBefore(xml_R, xml_)
+                            xml_pP.InsertBefore(xml_pC, xml_)
 
                             Dim nSelIndex As Integer = tcMenu.SelectedIndex
 
@@ -421,7 +419,7 @@ Partial Public Class MenuEditorForm
                                         ' tag is rebound to the new XML node so later lookups by
                                         ' identity still work.
                                         tvn_R = CType(tv_.Clone, TreeNode)
-                                        tvn_R.Tag = xml_R
+                                        tvn_R.Tag = xml_pC
                                         tv_.Remove()
                                         ' After the old node at nOldIndex is removed, inserting
                                         ' at nOldIndex - 1 puts the copy before its former
@@ -512,9 +510,8 @@ Partial Public Class MenuEditorForm
                             RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                             RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                            Dim xml_R As XmlNode = xml_pC
                             xml_pP.RemoveChild(xml_pC)
-                            xml_pP.InsertAfter(xml_R, xml_)
+                            xml_pP.InsertAfter(xml_pC, xml_)
 
                             Dim nSelIndex As Integer = tcMenu.SelectedIndex
 
@@ -546,7 +543,7 @@ Partial Public Class MenuEditorForm
 
                                     nOldIndex = tv_.Index
                                     tvn_R = CType(tv_.Clone, TreeNode)
-                                    tvn_R.Tag = xml_R
+                                    tvn_R.Tag = xml_pC
                                     tv_.Remove()
                                     ' After removal the following nodes shift down by one, so nOldIndex
                                     ' + 1 lands after the former next node. For example, index 3
