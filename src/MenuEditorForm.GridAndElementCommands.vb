@@ -33,19 +33,18 @@ Partial Public Class MenuEditorForm
                         End If
                     Next
                     If Not IsNothing(xnfound) Then
-                        Dim xmln_move As XmlNode = xnfound
-                        If Not IsNothing(xmln_move) Then
+                        If Not IsNothing(xnfound) Then
                             Dim badd_ As Boolean = False
-                            If Not IsNothing(xmln_move.Attributes("replace")) Then
-                                If xmln_move.Attributes("replace").Value.ToLower.Equals("next") Then
+                            If Not IsNothing(xnfound.Attributes("replace")) Then
+                                If xnfound.Attributes("replace").Value.ToLower.Equals("next") Then
                                     badd_ = True
                                 End If
                             End If
                             ' The id is lowercased before searching, so the two find strings can
                             ' only match if they are lowercase. A match at position 0 does not
                             ' count. Both strings must appear.
-                            If xmln_move.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso
-                                xmln_move.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
+                            If xnfound.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso
+                                xnfound.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
                                 badd_ = True
                             End If
                             ' This keeps the button that was chosen before the redraw, so the same
@@ -61,7 +60,7 @@ Partial Public Class MenuEditorForm
                             ' The element node itself is moved, so everything below it stays in
                             ' the document.
                             xmlParent.RemoveChild(xml_setEl)
-                            xmlParent.InsertAfter(xml_setEl, xmln_move)
+                            xmlParent.InsertAfter(xml_setEl, xnfound)
 
                             FillMenu3x4Data(tvMenu.SelectedNode)
                             ReloadInnerXml()
@@ -487,14 +486,13 @@ Partial Public Class MenuEditorForm
                 End If
             Next
             If Not IsNothing(xmlPrevElement) Then
-                Dim xmlEl As XmlNode = xmlPrevElement
 
                 RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
                 RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                 RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
                 xmlParent.RemoveChild(xmlSel)
-                xmlParent.InsertBefore(xmlSel, xmlEl)
+                xmlParent.InsertBefore(xmlSel, xmlPrevElement)
 
                 ReloadInnerXml()
                 WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", Color.DarkRed)
@@ -549,14 +547,13 @@ Partial Public Class MenuEditorForm
                 End If
             Next
             If Not IsNothing(xmlPrevElement) Then
-                Dim xmlEl As XmlNode = xmlPrevElement
 
                 RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
                 RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
                 RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
                 xmlParent.RemoveChild(xmlSel)
-                xmlParent.InsertAfter(xmlSel, xmlEl)
+                xmlParent.InsertAfter(xmlSel, xmlPrevElement)
 
                 ReloadInnerXml()
                 WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", Color.DarkRed)

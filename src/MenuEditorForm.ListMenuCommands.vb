@@ -150,18 +150,17 @@ Partial Public Class MenuEditorForm
                     Next
                     If Not IsNothing(xmlItemPrevious) Then
                         '--------------long replace
-                        Dim xmlItemChangeWith As XmlNode = xmlItemPrevious
-                        If Not IsNothing(xmlItemChangeWith) Then
+                        If Not IsNothing(xmlItemPrevious) Then
                             '----------- check if is replace next
                             Dim iReplaceNext As Boolean = False
                             ' The neighbour is hidden from the list when it has replace="next".
                             ' When that happens the list index of the moved row does not change.
-                            If Not IsNothing(xmlItemChangeWith.Attributes("replace")) Then
-                                If xmlItemChangeWith.Attributes("replace").Value.ToLower.Equals("next") Then iReplaceNext = True
+                            If Not IsNothing(xmlItemPrevious.Attributes("replace")) Then
+                                If xmlItemPrevious.Attributes("replace").Value.ToLower.Equals("next") Then iReplaceNext = True
                             End If
                             ' Both marker strings must occur past the first character of the id,
                             ' because a match at index 0 gives 0 and fails "> 0".
-                            If xmlItemChangeWith.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso xmlItemChangeWith.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
+                            If xmlItemPrevious.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso xmlItemPrevious.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
                                 iReplaceNext = True
                             End If
                             '-------------
@@ -171,7 +170,7 @@ Partial Public Class MenuEditorForm
                             ' The node itself is moved, so the tree nodes below it keep tagging
                             ' nodes of the document.
                             xmlItemParent.RemoveChild(xmlItem)
-                            xmlItemParent.InsertBefore(xmlItem, xmlItemChangeWith)
+                            xmlItemParent.InsertBefore(xmlItem, xmlItemPrevious)
                             Dim indexInsert As Object = lvItems.SelectedIndices(0)
                             '--------replace next 
                             If Not iReplaceNext Then
@@ -243,16 +242,15 @@ Partial Public Class MenuEditorForm
                         End If
                     Next
                     If Not IsNothing(xmlItemNext) Then
-                        Dim xmlItemOf As XmlNode = xmlItemNext
-                        If Not IsNothing(xmlItemOf) Then
+                        If Not IsNothing(xmlItemNext) Then
                             '----------- check if is replace next
                             Dim iReplaceNext As Boolean = False
-                            If Not IsNothing(xmlItemOf.Attributes("replace")) Then
-                                If xmlItemOf.Attributes("replace").Value.ToLower.Equals("next") Then iReplaceNext = True
+                            If Not IsNothing(xmlItemNext.Attributes("replace")) Then
+                                If xmlItemNext.Attributes("replace").Value.ToLower.Equals("next") Then iReplaceNext = True
                             End If
                             ' The hidden-id test works the same way as for the upward move. Both
                             ' markers must be found past index 0.
-                            If xmlItemOf.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso xmlItemOf.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
+                            If xmlItemNext.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso xmlItemNext.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
                                 iReplaceNext = True
                             End If
                             '-------------
@@ -262,7 +260,7 @@ Partial Public Class MenuEditorForm
                             xmlItemParent.RemoveChild(xmlItem)
                             ' The node goes directly after the next element, so any non-element
                             ' nodes between the two stay in front of it.
-                            xmlItemParent.InsertAfter(xmlItem, xmlItemOf)
+                            xmlItemParent.InsertAfter(xmlItem, xmlItemNext)
                             Dim indexInsert As Object = lvItems.SelectedIndices(0)
                             '--------replace next 
                             If Not iReplaceNext Then

@@ -353,15 +353,13 @@ Partial Public Class MenuEditorForm
 
                     If Not IsNothing(xml_Target) Then
 
-                        Dim xml_ As XmlNode
 
-                        xml_ = xml_Target
-                        If Not IsNothing(xml_) Then
+                        If Not IsNothing(xml_Target) Then
 
                             Dim bMoveOne As Boolean = False
 
-                            If Not IsNothing(xml_.Attributes("replace")) Then
-                                If xml_.Attributes("replace").Value.ToLower.Equals("next") Then
+                            If Not IsNothing(xml_Target.Attributes("replace")) Then
+                                If xml_Target.Attributes("replace").Value.ToLower.Equals("next") Then
                                     bMoveOne = True
                                 End If
                             End If
@@ -369,8 +367,8 @@ Partial Public Class MenuEditorForm
                             ' The id is lowercased before the search, so both find strings must be
                             ' lowercase to match. IndexOf > 0 needs each string found past
                             ' position 0, so an id that starts with one of them does not count.
-                            If xml_.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso _
-                               xml_.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
+                            If xml_Target.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso _
+                               xml_Target.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
                                 bMoveOne = True
                             End If
 
@@ -383,7 +381,7 @@ Partial Public Class MenuEditorForm
 
                             ' The node itself is moved, so the tags below it stay in the document.
                             xml_pP.RemoveChild(xml_pC)
-                            xml_pP.InsertBefore(xml_pC, xml_)
+                            xml_pP.InsertBefore(xml_pC, xml_Target)
 
                             Dim nSelIndex As Integer = tcMenu.SelectedIndex
 
@@ -486,23 +484,21 @@ Partial Public Class MenuEditorForm
 
                     If Not IsNothing(xml_Target) Then
 
-                        Dim xml_ As XmlNode
 
-                        xml_ = xml_Target
-                        If Not IsNothing(xml_) Then
+                        If Not IsNothing(xml_Target) Then
 
                             Dim bMoveOne As Boolean = False
 
-                            If Not IsNothing(xml_.Attributes("replace")) Then
-                                If xml_.Attributes("replace").Value.ToLower.Equals("next") Then
+                            If Not IsNothing(xml_Target.Attributes("replace")) Then
+                                If xml_Target.Attributes("replace").Value.ToLower.Equals("next") Then
 
                                     bMoveOne = True
 
                                 End If
                             End If
 
-                            If xml_.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso _
-                               xml_.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
+                            If xml_Target.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso _
+                               xml_Target.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
                                 bMoveOne = True
                             End If
 
@@ -511,7 +507,7 @@ Partial Public Class MenuEditorForm
                             RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
                             xml_pP.RemoveChild(xml_pC)
-                            xml_pP.InsertAfter(xml_pC, xml_)
+                            xml_pP.InsertAfter(xml_pC, xml_Target)
 
                             Dim nSelIndex As Integer = tcMenu.SelectedIndex
 
