@@ -33,76 +33,74 @@ Partial Public Class MenuEditorForm
                         End If
                     Next
                     If Not IsNothing(xnfound) Then
-                        If Not IsNothing(xnfound) Then
-                            Dim badd_ As Boolean = False
-                            If Not IsNothing(xnfound.Attributes("replace")) Then
-                                If xnfound.Attributes("replace").Value.ToLower.Equals("next") Then
-                                    badd_ = True
-                                End If
-                            End If
-                            ' The id is lowercased before searching, so the two find strings can
-                            ' only match if they are lowercase. A match at position 0 does not
-                            ' count. Both strings must appear.
-                            If xnfound.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso
-                                xnfound.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
+                        Dim badd_ As Boolean = False
+                        If Not IsNothing(xnfound.Attributes("replace")) Then
+                            If xnfound.Attributes("replace").Value.ToLower.Equals("next") Then
                                 badd_ = True
                             End If
-                            ' This keeps the button that was chosen before the redraw, so the same
-                            ' button is used for focus or redraw afterwards.
-                            Dim savedButton As Object = selectedButton_
-                            ' The document change handlers are detached while the element is
-                            ' removed and reinserted, and the tree is then adjusted by
-                            ' hand below. Every path that detaches them must reattach them.
-                            RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
-                            RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
-                            RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
+                        End If
+                        ' The id is lowercased before searching, so the two find strings can
+                        ' only match if they are lowercase. A match at position 0 does not
+                        ' count. Both strings must appear.
+                        If xnfound.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso
+                            xnfound.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
+                            badd_ = True
+                        End If
+                        ' This keeps the button that was chosen before the redraw, so the same
+                        ' button is used for focus or redraw afterwards.
+                        Dim savedButton As Object = selectedButton_
+                        ' The document change handlers are detached while the element is
+                        ' removed and reinserted, and the tree is then adjusted by
+                        ' hand below. Every path that detaches them must reattach them.
+                        RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
+                        RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
+                        RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                            ' The element node itself is moved, so everything below it stays in
-                            ' the document.
-                            xmlParent.RemoveChild(xml_setEl)
-                            xmlParent.InsertAfter(xml_setEl, xnfound)
+                        ' The element node itself is moved, so everything below it stays in
+                        ' the document.
+                        xmlParent.RemoveChild(xml_setEl)
+                        xmlParent.InsertAfter(xml_setEl, xnfound)
 
-                            FillMenu3x4Data(tvMenu.SelectedNode)
-                            ReloadInnerXml()
-                            WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", Color.DarkRed)
+                        FillMenu3x4Data(tvMenu.SelectedNode)
+                        ReloadInnerXml()
+                        WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", Color.DarkRed)
 
-                            AddHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
-                            AddHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
-                            AddHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
+                        AddHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
+                        AddHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
+                        AddHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                            ' The children of the selected tree node mirror the element children
-                            ' that the grid shows.
-                            For Each oTreeNode As Windows.Forms.TreeNode In tvMenu.SelectedNode.Nodes
-                                Dim tvNodeVeElement As XmlNode = oTreeNode.Tag
-                                If Not IsNothing(tvNodeVeElement) AndAlso (tvNodeVeElement Is xml_setEl) Then
-                                    Dim nIndex As Integer = oTreeNode.Index
-                                    Dim tvNewParent As Windows.Forms.TreeNode = oTreeNode.Clone
-                                    tvNewParent.Tag = xml_setEl
-                                    oTreeNode.Remove()
-                                    ' The node is removed before this insert, so nIndex + 1 lands
-                                    ' after the sibling that moved up into its slot. For example,
-                                    ' moving A in A,B,C: removing it leaves B,C, and inserting at
-                                    ' 1 gives B,A,C.
-                                    tvMenu.SelectedNode.Nodes.Insert(nIndex + 1, tvNewParent)
-                                    Exit For
-                                End If
-                            Next
-
-                            ' When the element now before the moved one is a replace="next" or
-                            ' hook item, the grid cannot show the moved item. So the saved button
-                            ' is redrawn instead of receiving focus.
-                            If Not badd_ Then
-                                SetM1FocusAfterMove(savedButton, False)
-                            Else
-                                MsgBox("Menu do not display tag in 2 cases:" + vbCrLf +
-                                       "1) if tag contain attribute: replace='next'" + vbCrLf +
-                                       "2) if tag ID contain: '_AccessoryHook' (exmpl.: Entertainment_AccessoryHook1_Id)" + vbCrLf + vbCrLf +
-                                       "Currntly - this item move, but not display in current Menu View" + vbCrLf +
-                                       "You will see moving in Tree View on the left pannel",
-                                       MsgBoxStyle.Information,
-                                       "MenuEditor")
-                                mb_Click(savedButton, Nothing)
+                        ' The children of the selected tree node mirror the element children
+                        ' that the grid shows.
+                        For Each oTreeNode As Windows.Forms.TreeNode In tvMenu.SelectedNode.Nodes
+                            Dim tvNodeVeElement As XmlNode = oTreeNode.Tag
+                            If Not IsNothing(tvNodeVeElement) AndAlso (tvNodeVeElement Is xml_setEl) Then
+                                Dim nIndex As Integer = oTreeNode.Index
+                                Dim tvNewParent As Windows.Forms.TreeNode = oTreeNode.Clone
+                                tvNewParent.Tag = xml_setEl
+                                oTreeNode.Remove()
+                                ' The node is removed before this insert, so nIndex + 1 lands
+                                ' after the sibling that moved up into its slot. For example,
+                                ' moving A in A,B,C: removing it leaves B,C, and inserting at
+                                ' 1 gives B,A,C.
+                                tvMenu.SelectedNode.Nodes.Insert(nIndex + 1, tvNewParent)
+                                Exit For
                             End If
+                        Next
+
+                        ' When the element now before the moved one is a replace="next" or
+                        ' hook item, the grid cannot show the moved item. So the saved button
+                        ' is redrawn instead of receiving focus.
+                        If Not badd_ Then
+                            SetM1FocusAfterMove(savedButton, False)
+                        Else
+                            MsgBox("Menu do not display tag in 2 cases:" + vbCrLf +
+                                   "1) if tag contain attribute: replace='next'" + vbCrLf +
+                                   "2) if tag ID contain: '_AccessoryHook' (exmpl.: Entertainment_AccessoryHook1_Id)" + vbCrLf + vbCrLf +
+                                   "Currntly - this item move, but not display in current Menu View" + vbCrLf +
+                                   "You will see moving in Tree View on the left pannel",
+                                   MsgBoxStyle.Information,
+                                   "MenuEditor")
+                            mb_Click(savedButton, Nothing)
                         End If
                     End If
                 End If

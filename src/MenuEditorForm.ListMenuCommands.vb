@@ -150,70 +150,68 @@ Partial Public Class MenuEditorForm
                     Next
                     If Not IsNothing(xmlItemPrevious) Then
                         '--------------long replace
-                        If Not IsNothing(xmlItemPrevious) Then
-                            '----------- check if is replace next
-                            Dim iReplaceNext As Boolean = False
-                            ' The neighbour is hidden from the list when it has replace="next".
-                            ' When that happens the list index of the moved row does not change.
-                            If Not IsNothing(xmlItemPrevious.Attributes("replace")) Then
-                                If xmlItemPrevious.Attributes("replace").Value.ToLower.Equals("next") Then iReplaceNext = True
-                            End If
-                            ' Both marker strings must occur past the first character of the id,
-                            ' because a match at index 0 gives 0 and fails "> 0".
-                            If xmlItemPrevious.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso xmlItemPrevious.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
-                                iReplaceNext = True
-                            End If
-                            '-------------
-                            RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
-                            RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
-                            RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
-                            ' The node itself is moved, so the tree nodes below it keep tagging
-                            ' nodes of the document.
-                            xmlItemParent.RemoveChild(xmlItem)
-                            xmlItemParent.InsertBefore(xmlItem, xmlItemPrevious)
-                            Dim indexInsert As Object = lvItems.SelectedIndices(0)
-                            '--------replace next 
-                            If Not iReplaceNext Then
-                                ' Example: moving the row at index 3 past a visible element
-                                ' reselects index 2. Moving it past a hidden one keeps index 3,
-                                ' because the hidden neighbour has no row.
-                                FillMenuListData(tvMenu.SelectedNode, indexInsert - 1)
-                            Else
-                                FillMenuListData(tvMenu.SelectedNode, indexInsert)
-                            End If
-                            '-------------
-                            ReloadInnerXml()
-                            WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", System.Drawing.Color.DarkRed)
-                            AddHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
-                            AddHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
-                            AddHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
-                            '-------------long replace end
-                            Dim tvMenuParent As TreeNode = tvMenu.SelectedNode
-                            ' The tree shows hidden elements too, so the tree node always moves
-                            ' one place, whatever iReplaceNext says.
-                            For Each tnAncestors As TreeNode In tvMenuParent.Nodes
-                                Dim xmlAncestorsChild As XmlNode = tnAncestors.Tag
-                                If Not IsNothing(xmlAncestorsChild) Then
-                                    If xmlAncestorsChild Is xmlItem Then
-                                        Dim indexNew As Integer = tnAncestors.Index
-                                        Dim tvMenuTwo As TreeNode
-                                        tvMenuTwo = tnAncestors.Clone
-                                        tvMenuTwo.Tag = xmlItem
-                                        tnAncestors.Remove()
-                                        '--------insert before previos
-                                        tvMenuParent.Nodes.Insert(indexNew - 1, tvMenuTwo)
-                                        '--------
-                                        Exit For
-                                    End If
+                        '----------- check if is replace next
+                        Dim iReplaceNext As Boolean = False
+                        ' The neighbour is hidden from the list when it has replace="next".
+                        ' When that happens the list index of the moved row does not change.
+                        If Not IsNothing(xmlItemPrevious.Attributes("replace")) Then
+                            If xmlItemPrevious.Attributes("replace").Value.ToLower.Equals("next") Then iReplaceNext = True
+                        End If
+                        ' Both marker strings must occur past the first character of the id,
+                        ' because a match at index 0 gives 0 and fails "> 0".
+                        If xmlItemPrevious.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso xmlItemPrevious.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
+                            iReplaceNext = True
+                        End If
+                        '-------------
+                        RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
+                        RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
+                        RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
+                        ' The node itself is moved, so the tree nodes below it keep tagging
+                        ' nodes of the document.
+                        xmlItemParent.RemoveChild(xmlItem)
+                        xmlItemParent.InsertBefore(xmlItem, xmlItemPrevious)
+                        Dim indexInsert As Object = lvItems.SelectedIndices(0)
+                        '--------replace next 
+                        If Not iReplaceNext Then
+                            ' Example: moving the row at index 3 past a visible element
+                            ' reselects index 2. Moving it past a hidden one keeps index 3,
+                            ' because the hidden neighbour has no row.
+                            FillMenuListData(tvMenu.SelectedNode, indexInsert - 1)
+                        Else
+                            FillMenuListData(tvMenu.SelectedNode, indexInsert)
+                        End If
+                        '-------------
+                        ReloadInnerXml()
+                        WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", System.Drawing.Color.DarkRed)
+                        AddHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
+                        AddHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
+                        AddHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
+                        '-------------long replace end
+                        Dim tvMenuParent As TreeNode = tvMenu.SelectedNode
+                        ' The tree shows hidden elements too, so the tree node always moves
+                        ' one place, whatever iReplaceNext says.
+                        For Each tnAncestors As TreeNode In tvMenuParent.Nodes
+                            Dim xmlAncestorsChild As XmlNode = tnAncestors.Tag
+                            If Not IsNothing(xmlAncestorsChild) Then
+                                If xmlAncestorsChild Is xmlItem Then
+                                    Dim indexNew As Integer = tnAncestors.Index
+                                    Dim tvMenuTwo As TreeNode
+                                    tvMenuTwo = tnAncestors.Clone
+                                    tvMenuTwo.Tag = xmlItem
+                                    tnAncestors.Remove()
+                                    '--------insert before previos
+                                    tvMenuParent.Nodes.Insert(indexNew - 1, tvMenuTwo)
+                                    '--------
+                                    Exit For
                                 End If
-                            Next
-                            If iReplaceNext Then
-                                MsgBox("Menu do not display tag in 2 cases:" + vbNewLine + _
-                                        "1) if tag contain attribute: replace='next'" + vbNewLine + _
-                                        "2) if tag ID contain: '_AccessoryHook' (exmpl.: Entertainment_AccessoryHook1_Id)" + vbNewLine + vbNewLine + _
-                                        "Currently - this item move, but not display in current Menu View" + vbNewLine + _
-                                        "You will see moving in Tree View on the left pannel", MsgBoxStyle.Information, "MenuEditor")
                             End If
+                        Next
+                        If iReplaceNext Then
+                            MsgBox("Menu do not display tag in 2 cases:" + vbNewLine + _
+                                    "1) if tag contain attribute: replace='next'" + vbNewLine + _
+                                    "2) if tag ID contain: '_AccessoryHook' (exmpl.: Entertainment_AccessoryHook1_Id)" + vbNewLine + vbNewLine + _
+                                    "Currently - this item move, but not display in current Menu View" + vbNewLine + _
+                                    "You will see moving in Tree View on the left pannel", MsgBoxStyle.Information, "MenuEditor")
                         End If
                     End If
                 End If
@@ -242,66 +240,64 @@ Partial Public Class MenuEditorForm
                         End If
                     Next
                     If Not IsNothing(xmlItemNext) Then
-                        If Not IsNothing(xmlItemNext) Then
-                            '----------- check if is replace next
-                            Dim iReplaceNext As Boolean = False
-                            If Not IsNothing(xmlItemNext.Attributes("replace")) Then
-                                If xmlItemNext.Attributes("replace").Value.ToLower.Equals("next") Then iReplaceNext = True
-                            End If
-                            ' The hidden-id test works the same way as for the upward move. Both
-                            ' markers must be found past index 0.
-                            If xmlItemNext.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso xmlItemNext.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
-                                iReplaceNext = True
-                            End If
-                            '-------------
-                            RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
-                            RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
-                            RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
-                            xmlItemParent.RemoveChild(xmlItem)
-                            ' The node goes directly after the next element, so any non-element
-                            ' nodes between the two stay in front of it.
-                            xmlItemParent.InsertAfter(xmlItem, xmlItemNext)
-                            Dim indexInsert As Object = lvItems.SelectedIndices(0)
-                            '--------replace next 
-                            If Not iReplaceNext Then
-                                ' A visible neighbour shifts the selection down one row. A hidden
-                                ' neighbour leaves it at the same index.
-                                FillMenuListData(tvMenu.SelectedNode, indexInsert + 1)
-                            Else
-                                FillMenuListData(tvMenu.SelectedNode, indexInsert)
-                            End If
-                            '-------------
-                            ReloadInnerXml()
-                            WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", System.Drawing.Color.DarkRed)
-                            AddHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
-                            AddHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
-                            AddHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
+                        '----------- check if is replace next
+                        Dim iReplaceNext As Boolean = False
+                        If Not IsNothing(xmlItemNext.Attributes("replace")) Then
+                            If xmlItemNext.Attributes("replace").Value.ToLower.Equals("next") Then iReplaceNext = True
+                        End If
+                        ' The hidden-id test works the same way as for the upward move. Both
+                        ' markers must be found past index 0.
+                        If xmlItemNext.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso xmlItemNext.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
+                            iReplaceNext = True
+                        End If
+                        '-------------
+                        RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
+                        RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
+                        RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
+                        xmlItemParent.RemoveChild(xmlItem)
+                        ' The node goes directly after the next element, so any non-element
+                        ' nodes between the two stay in front of it.
+                        xmlItemParent.InsertAfter(xmlItem, xmlItemNext)
+                        Dim indexInsert As Object = lvItems.SelectedIndices(0)
+                        '--------replace next 
+                        If Not iReplaceNext Then
+                            ' A visible neighbour shifts the selection down one row. A hidden
+                            ' neighbour leaves it at the same index.
+                            FillMenuListData(tvMenu.SelectedNode, indexInsert + 1)
+                        Else
+                            FillMenuListData(tvMenu.SelectedNode, indexInsert)
+                        End If
+                        '-------------
+                        ReloadInnerXml()
+                        WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", System.Drawing.Color.DarkRed)
+                        AddHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
+                        AddHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
+                        AddHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                            ' This loop matches on the original xmlItem because the tree node Tag
-                            ' was not updated by the XML swap.
-                            For Each tnAncestors As TreeNode In tvMenu.SelectedNode.Nodes
-                                Dim xmlAncestorsChild As XmlNode = tnAncestors.Tag
-                                If Not IsNothing(xmlAncestorsChild) Then
-                                    If xmlAncestorsChild Is xmlItem Then
-                                        Dim indexNew As Integer = tnAncestors.Index
-                                        Dim tvMenuTwo As TreeNode
-                                        tvMenuTwo = tnAncestors.Clone
-                                        tvMenuTwo.Tag = xmlItem
-                                        tnAncestors.Remove()
-                                        '--------insert after next
-                                        tvMenu.SelectedNode.Nodes.Insert(indexNew + 1, tvMenuTwo)
-                                        '--------
-                                        Exit For
-                                    End If
+                        ' This loop matches on the original xmlItem because the tree node Tag
+                        ' was not updated by the XML swap.
+                        For Each tnAncestors As TreeNode In tvMenu.SelectedNode.Nodes
+                            Dim xmlAncestorsChild As XmlNode = tnAncestors.Tag
+                            If Not IsNothing(xmlAncestorsChild) Then
+                                If xmlAncestorsChild Is xmlItem Then
+                                    Dim indexNew As Integer = tnAncestors.Index
+                                    Dim tvMenuTwo As TreeNode
+                                    tvMenuTwo = tnAncestors.Clone
+                                    tvMenuTwo.Tag = xmlItem
+                                    tnAncestors.Remove()
+                                    '--------insert after next
+                                    tvMenu.SelectedNode.Nodes.Insert(indexNew + 1, tvMenuTwo)
+                                    '--------
+                                    Exit For
                                 End If
-                            Next
-                            If iReplaceNext Then
-                                MsgBox("Menu do not display tag in 2 cases:" + vbNewLine + _
-                                        "1) if tag contain attribute: replace='next'" + vbNewLine + _
-                                        "2) if tag ID contain: '_AccessoryHook' (exmpl.: Entertainment_AccessoryHook1_Id)" + vbNewLine + vbNewLine + _
-                                        "Currntly - this item move, but not display in current Menu View" + vbNewLine + _
-                                        "You will see moving in Tree View on the left pannel", MsgBoxStyle.Information, "MenuEditor")
                             End If
+                        Next
+                        If iReplaceNext Then
+                            MsgBox("Menu do not display tag in 2 cases:" + vbNewLine + _
+                                    "1) if tag contain attribute: replace='next'" + vbNewLine + _
+                                    "2) if tag ID contain: '_AccessoryHook' (exmpl.: Entertainment_AccessoryHook1_Id)" + vbNewLine + vbNewLine + _
+                                    "Currntly - this item move, but not display in current Menu View" + vbNewLine + _
+                                    "You will see moving in Tree View on the left pannel", MsgBoxStyle.Information, "MenuEditor")
                         End If
                     End If
                 End If

@@ -354,96 +354,94 @@ Partial Public Class MenuEditorForm
                     If Not IsNothing(xml_Target) Then
 
 
-                        If Not IsNothing(xml_Target) Then
 
-                            Dim bMoveOne As Boolean = False
+                        Dim bMoveOne As Boolean = False
 
-                            If Not IsNothing(xml_Target.Attributes("replace")) Then
-                                If xml_Target.Attributes("replace").Value.ToLower.Equals("next") Then
-                                    bMoveOne = True
-                                End If
-                            End If
-
-                            ' The id is lowercased before the search, so both find strings must be
-                            ' lowercase to match. IndexOf > 0 needs each string found past
-                            ' position 0, so an id that starts with one of them does not count.
-                            If xml_Target.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso _
-                               xml_Target.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
+                        If Not IsNothing(xml_Target.Attributes("replace")) Then
+                            If xml_Target.Attributes("replace").Value.ToLower.Equals("next") Then
                                 bMoveOne = True
                             End If
+                        End If
 
-                            ' Document events are detached for the whole remove and insert
-                            ' sequence, so none of the three xmld handlers runs for these edits.
-                            ' They are reattached only after ReloadInnerXml.
-                            RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
-                            RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
-                            RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
+                        ' The id is lowercased before the search, so both find strings must be
+                        ' lowercase to match. IndexOf > 0 needs each string found past
+                        ' position 0, so an id that starts with one of them does not count.
+                        If xml_Target.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso _
+                           xml_Target.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
+                            bMoveOne = True
+                        End If
 
-                            ' The node itself is moved, so the tags below it stay in the document.
-                            xml_pP.RemoveChild(xml_pC)
-                            xml_pP.InsertBefore(xml_pC, xml_Target)
+                        ' Document events are detached for the whole remove and insert
+                        ' sequence, so none of the three xmld handlers runs for these edits.
+                        ' They are reattached only after ReloadInnerXml.
+                        RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
+                        RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
+                        RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                            Dim nSelIndex As Integer = tcMenu.SelectedIndex
+                        ' The node itself is moved, so the tags below it stay in the document.
+                        xml_pP.RemoveChild(xml_pC)
+                        xml_pP.InsertBefore(xml_pC, xml_Target)
 
-                            ' A target that the menu view does not show has no tab of its own, so
-                            ' the selected tab index stays the same instead of moving back by one.
-                            If Not bMoveOne Then
-                                FillMenuTabData(tvMenu.SelectedNode, nSelIndex - 1)
-                            Else
-                                FillMenuTabData(tvMenu.SelectedNode, nSelIndex)
-                            End If
+                        Dim nSelIndex As Integer = tcMenu.SelectedIndex
 
-                            ReloadInnerXml()
-                            WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", Drawing.Color.DarkRed)
+                        ' A target that the menu view does not show has no tab of its own, so
+                        ' the selected tab index stays the same instead of moving back by one.
+                        If Not bMoveOne Then
+                            FillMenuTabData(tvMenu.SelectedNode, nSelIndex - 1)
+                        Else
+                            FillMenuTabData(tvMenu.SelectedNode, nSelIndex)
+                        End If
 
-                            AddHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
-                            AddHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
-                            AddHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
+                        ReloadInnerXml()
+                        WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", Drawing.Color.DarkRed)
 
-                            'Update TVW Menu
-                            With tvMenu.SelectedNode
+                        AddHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
+                        AddHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
+                        AddHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
 
-                                Dim xml_tmp As XmlNode 'For ID
-                                Dim tvn_R As TreeNode
-                                Dim nOldIndex As Integer
-                                For Each tv_ As TreeNode In .Nodes
+                        'Update TVW Menu
+                        With tvMenu.SelectedNode
 
-                                    xml_tmp = CType(tv_.Tag, XmlNode)
+                            Dim xml_tmp As XmlNode 'For ID
+                            Dim tvn_R As TreeNode
+                            Dim nOldIndex As Integer
+                            For Each tv_ As TreeNode In .Nodes
 
-                                    If Not IsNothing(xml_tmp) AndAlso xml_tmp Is xml_pC Then
+                                xml_tmp = CType(tv_.Tag, XmlNode)
 
-                                        nOldIndex = tv_.Index
-                                        ' The clone keeps the tree node's text and images, and its
-                                        ' tag is rebound to the new XML node so later lookups by
-                                        ' identity still work.
-                                        tvn_R = CType(tv_.Clone, TreeNode)
-                                        tvn_R.Tag = xml_pC
-                                        tv_.Remove()
-                                        ' After the old node at nOldIndex is removed, inserting
-                                        ' at nOldIndex - 1 puts the copy before its former
-                                        ' neighbour. For example, a node at index 3 is removed
-                                        ' and reinserted at 2.
-                                        .Nodes.Insert(nOldIndex - 1, tvn_R)
-                                        Exit For
+                                If Not IsNothing(xml_tmp) AndAlso xml_tmp Is xml_pC Then
 
-                                    End If
-
-                                Next
-
-
-                                If bMoveOne Then
-
-                                    MsgBox("Menu do not display tag in 2 cases:" & vbNewLine & _
-                                           "1) if tag contain attribute: replace='next'" & vbNewLine & _
-                                           "2) if tag ID contain: '_AccessoryHook' (exmpl.: Entertainment_AccessoryHook1_Id)" & vbNewLine & vbNewLine & _
-                                           "Currently - this item move, but not display in current Menu View" & vbNewLine & _
-                                           "You will see moving in Tree View on the left pannel", MsgBoxStyle.Information, "MenuEditor")
+                                    nOldIndex = tv_.Index
+                                    ' The clone keeps the tree node's text and images, and its
+                                    ' tag is rebound to the new XML node so later lookups by
+                                    ' identity still work.
+                                    tvn_R = CType(tv_.Clone, TreeNode)
+                                    tvn_R.Tag = xml_pC
+                                    tv_.Remove()
+                                    ' After the old node at nOldIndex is removed, inserting
+                                    ' at nOldIndex - 1 puts the copy before its former
+                                    ' neighbour. For example, a node at index 3 is removed
+                                    ' and reinserted at 2.
+                                    .Nodes.Insert(nOldIndex - 1, tvn_R)
+                                    Exit For
 
                                 End If
 
-                            End With
+                            Next
 
-                        End If
+
+                            If bMoveOne Then
+
+                                MsgBox("Menu do not display tag in 2 cases:" & vbNewLine & _
+                                       "1) if tag contain attribute: replace='next'" & vbNewLine & _
+                                       "2) if tag ID contain: '_AccessoryHook' (exmpl.: Entertainment_AccessoryHook1_Id)" & vbNewLine & vbNewLine & _
+                                       "Currently - this item move, but not display in current Menu View" & vbNewLine & _
+                                       "You will see moving in Tree View on the left pannel", MsgBoxStyle.Information, "MenuEditor")
+
+                            End If
+
+                        End With
+
 
                     End If
                 End If
@@ -485,83 +483,81 @@ Partial Public Class MenuEditorForm
                     If Not IsNothing(xml_Target) Then
 
 
-                        If Not IsNothing(xml_Target) Then
 
-                            Dim bMoveOne As Boolean = False
+                        Dim bMoveOne As Boolean = False
 
-                            If Not IsNothing(xml_Target.Attributes("replace")) Then
-                                If xml_Target.Attributes("replace").Value.ToLower.Equals("next") Then
+                        If Not IsNothing(xml_Target.Attributes("replace")) Then
+                            If xml_Target.Attributes("replace").Value.ToLower.Equals("next") Then
 
-                                    bMoveOne = True
-
-                                End If
-                            End If
-
-                            If xml_Target.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso _
-                               xml_Target.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
                                 bMoveOne = True
-                            End If
-
-                            RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
-                            RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
-                            RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
-
-                            xml_pP.RemoveChild(xml_pC)
-                            xml_pP.InsertAfter(xml_pC, xml_Target)
-
-                            Dim nSelIndex As Integer = tcMenu.SelectedIndex
-
-                            ' Same rule as moving up: a hidden target keeps the tab index,
-                            ' otherwise the selection follows the item one tab forward.
-                            If Not bMoveOne Then
-                                FillMenuTabData(tvMenu.SelectedNode, nSelIndex + 1)
-                            Else
-                                FillMenuTabData(tvMenu.SelectedNode, nSelIndex)
-                            End If
-
-                            ReloadInnerXml()
-                            WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", Drawing.Color.DarkRed)
-
-                            AddHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
-                            AddHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
-                            AddHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
-
-                            'Update TVW Menu
-                            Dim xml_tmp As XmlNode 'For ID
-                            Dim tvn_R As TreeNode
-                            Dim nOldIndex As Integer
-
-                            For Each tv_ As TreeNode In tvMenu.SelectedNode.Nodes
-
-                                xml_tmp = CType(tv_.Tag, XmlNode)
-
-                                If Not IsNothing(xml_tmp) AndAlso xml_tmp Is xml_pC Then
-
-                                    nOldIndex = tv_.Index
-                                    tvn_R = CType(tv_.Clone, TreeNode)
-                                    tvn_R.Tag = xml_pC
-                                    tv_.Remove()
-                                    ' After removal the following nodes shift down by one, so nOldIndex
-                                    ' + 1 lands after the former next node. For example, index 3
-                                    ' goes to 4, behind the node that slid from 4 to 3.
-                                    tvMenu.SelectedNode.Nodes.Insert(nOldIndex + 1, tvn_R)
-                                    Exit For
-
-                                End If
-
-                            Next
-
-                            If bMoveOne Then
-
-                                MsgBox("Menu do not display tag in 2 cases:" & vbNewLine & _
-                                       "1) if tag contain attribute: replace='next'" & vbNewLine & _
-                                       "2) if tag ID contain: '_AccessoryHook' (exmpl.: Entertainment_AccessoryHook1_Id)" & vbNewLine & vbNewLine & _
-                                       "Currntly - this item move, but not display in current Menu View" & vbNewLine & _
-                                       "You will see moving in Tree View on the left pannel", MsgBoxStyle.Information, "MenuEditor")
 
                             End If
+                        End If
+
+                        If xml_Target.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND1) > 0 AndAlso _
+                           xml_Target.Attributes("id").Value.ToLower.IndexOf(STR_ACCESSORY_HOOK_FIND2) > 0 Then
+                            bMoveOne = True
+                        End If
+
+                        RemoveHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
+                        RemoveHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
+                        RemoveHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
+
+                        xml_pP.RemoveChild(xml_pC)
+                        xml_pP.InsertAfter(xml_pC, xml_Target)
+
+                        Dim nSelIndex As Integer = tcMenu.SelectedIndex
+
+                        ' Same rule as moving up: a hidden target keeps the tab index,
+                        ' otherwise the selection follows the item one tab forward.
+                        If Not bMoveOne Then
+                            FillMenuTabData(tvMenu.SelectedNode, nSelIndex + 1)
+                        Else
+                            FillMenuTabData(tvMenu.SelectedNode, nSelIndex)
+                        End If
+
+                        ReloadInnerXml()
+                        WriteSpecialTrace("Long Operaion: Clone, Delete Old, Insert New", Drawing.Color.DarkRed)
+
+                        AddHandler xmld.NodeChanged, AddressOf xmld_NodeChanged
+                        AddHandler xmld.NodeInserted, AddressOf xmld_NodeInserted
+                        AddHandler xmld.NodeRemoved, AddressOf xmld_NodeRemoved
+
+                        'Update TVW Menu
+                        Dim xml_tmp As XmlNode 'For ID
+                        Dim tvn_R As TreeNode
+                        Dim nOldIndex As Integer
+
+                        For Each tv_ As TreeNode In tvMenu.SelectedNode.Nodes
+
+                            xml_tmp = CType(tv_.Tag, XmlNode)
+
+                            If Not IsNothing(xml_tmp) AndAlso xml_tmp Is xml_pC Then
+
+                                nOldIndex = tv_.Index
+                                tvn_R = CType(tv_.Clone, TreeNode)
+                                tvn_R.Tag = xml_pC
+                                tv_.Remove()
+                                ' After removal the following nodes shift down by one, so nOldIndex
+                                ' + 1 lands after the former next node. For example, index 3
+                                ' goes to 4, behind the node that slid from 4 to 3.
+                                tvMenu.SelectedNode.Nodes.Insert(nOldIndex + 1, tvn_R)
+                                Exit For
+
+                            End If
+
+                        Next
+
+                        If bMoveOne Then
+
+                            MsgBox("Menu do not display tag in 2 cases:" & vbNewLine & _
+                                   "1) if tag contain attribute: replace='next'" & vbNewLine & _
+                                   "2) if tag ID contain: '_AccessoryHook' (exmpl.: Entertainment_AccessoryHook1_Id)" & vbNewLine & vbNewLine & _
+                                   "Currntly - this item move, but not display in current Menu View" & vbNewLine & _
+                                   "You will see moving in Tree View on the left pannel", MsgBoxStyle.Information, "MenuEditor")
 
                         End If
+
 
                     End If
 
