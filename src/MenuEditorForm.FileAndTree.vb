@@ -83,15 +83,14 @@ Partial Public Class MenuEditorForm
     End Sub
 
     Private Function LoadMenu(ByVal sFilePath As String) As Boolean
+        ' The tree is cleared whether or not the file loads: a failed load empties the document.
+        tvMenu.Nodes.Clear()
         Try
             xmld.Load(sFilePath)
         Catch ex As Exception
             MsgBox(sFilePath & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "Error load XML <CHECK it will open in IE browser or fix it>")
-            ' The failed load has emptied the document, so nothing of the tree is kept.
-            tvMenu.Nodes.Clear()
             Return False
         End Try
-        tvMenu.Nodes.Clear()
         tvMenu.Enabled = False
         Dim trSelectNode As TreeNode = Nothing
         Dim pathList As XmlNodeList = xmld.SelectNodes(STR_XML_LOAD_PATH)
